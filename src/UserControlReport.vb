@@ -1,0 +1,68 @@
+Public Class UserControlReport
+
+    Private balloonTip As BalloonToolTip
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Public Sub Init()
+        StartupInitializer.Init()
+
+        RemovalDateTimeLabel.Text = CStr(Registration.DateH())
+        RemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalR()))
+        DetectedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalD()))
+
+        ' This is the count left behind, detected minus removed: 12 detected and 9 removed
+        ' gives 3.
+        Dim intUnRemovable As Integer = Registration.SpyTotalD() - Registration.SpyTotalR()
+
+        '---- If Zero Display it.
+        If intUnRemovable = 0 Then
+            ' The ###,### format turns zero into an empty string, so zero has to be written
+            ' out here.
+            UnRemovableLabel.Text = "0"
+        Else
+            UnRemovableLabel.Text = String.Format("{0:###,###}", intUnRemovable)
+        End If
+
+        SetTitleText()
+    End Sub
+
+    Private Sub SetTitleText()
+
+        '---- Set Title Text.
+        If CInt(Registration.SpyTotalState()) = 0 Then
+            TitleRemovedLabel.Text = "0 Spy Objects Removed"
+        ElseIf CInt(Registration.SpyTotalState()) = 1 Then
+            TitleRemovedLabel.Text = "1 Spy Object Removed"
+        Else
+            TitleRemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalR())) & " Spy Objects Removed"
+        End If
+
+        ' This puts the count just right of the title, overlapping it by 8 pixels. A title at
+        ' X 15 that is 146 wide puts the count at X 153.
+        TitleRemovedLabel.Location = New Point(TitleLabel.Location.X + TitleLabel.Width - 8, TitleLabel.Location.Y)
+
+    End Sub
+
+    Private Sub btnSystemSummary_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewSummaryButton.Click
+        ProgramStartup.MainForm.lblSummary_Click(sender, e)
+    End Sub
+
+
+    Private Sub btnCloseSpySifter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+        ProgramStartup.MainForm.Dispose()
+    End Sub
+
+    Private Sub DetectedLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DetectedLabel.Click
+
+    End Sub
+
+End Class

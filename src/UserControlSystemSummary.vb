@@ -1,0 +1,117 @@
+Partial Public Class UserControlSystemSummary
+
+    Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+
+    Public Sub Init()
+
+        ' This call is outside the Try, so its exceptions reach the caller.
+        StartupInitializer.Init()
+
+        ' Any exception skips the remaining labels without notice, so later fields keep whatever
+        ' they showed before.
+        Try
+
+            displayCalulatedLabel()
+
+            'Figure out ItemsDetected Total
+            If CInt(Registration.GetItemsRemovedTotal()) = 0 Then
+
+                ' The "###,###" format renders zero as an empty string, so zero is written out
+                ' separately here and below.
+                ItemsDetectedToDateValue.Text = CStr(0)
+
+            Else
+
+                ItemsDetectedToDateValue.Text = String.Format("{0:###,###}", _
+                                               CInt(Registration.GetItemsRemovedTotal()))
+
+            End If
+
+
+            'Figure out ItemsRemoved Total
+            If CInt(Registration.GetItemsDeletedTotal()) = 0 Then
+
+                ItemsRemovedToDateValue.Text = CStr(0)
+
+            ElseIf CInt(Registration.GetItemsDeletedTotal()) = 1 Then
+
+                ItemsRemovedToDateValue.Text = CStr(1)
+
+            Else
+
+                ItemsRemovedToDateValue.Text = String.Format("{0:###,###}", _
+                                                CInt(Registration.GetItemsDeletedTotal()))
+
+            End If
+
+            If Registration.GetLastRemovalDate() = "" Then
+                LastScanValue.Text = "Never"
+            Else
+                LastScanValue.Text = CStr(Registration.GetLastRemovalDate())
+            End If
+
+            If CInt(Registration.GetResultDetected()) = 0 Then
+                LastResultDetectedValue.Text = "0 items detected"
+
+            ElseIf CInt(Registration.GetResultDetected()) = 1 Then
+                LastResultDetectedValue.Text = "1 item detected"
+
+            Else
+                LastResultDetectedValue.Text = String.Format("{0:###,###} items detected", CInt(Registration.GetResultDetected()))
+            End If
+
+            If CInt(Registration.GetResultDeleted()) = 0 Then
+                LastResultRemovedValue.Text = "0 items removed"
+            ElseIf CInt(Registration.GetResultDeleted()) = 1 Then
+                LastResultRemovedValue.Text = "1 item removed"
+            Else
+                LastResultRemovedValue.Text = String.Format("{0:###,###} items removed", CInt(Registration.GetResultDeleted()))
+            End If
+
+            AppVersionValue.Text = CStr(AppSettings.AppSetting44)
+            ' + binds tighter than &, so the revision plus 1234 is computed before joining;
+            ' revision 5 shows as "(1239)".
+            DbVersionValue.Text = AppSettings.LastUpdateStamp & " (" & AppSettings.DefinitionRevision + 1234 & ")"
+
+        Catch ex As Exception
+
+        End Try
+
+
+    End Sub
+
+    Private Sub lblScan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanButton.Click
+        ' The main form handler is passed Nothing for sender and arguments, so it must not rely on
+        ' them.
+        ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub CorpLogoPictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CorpLogoPictureBox.Click
+        System.Diagnostics.Process.Start(AppSettings.AppSetting26)
+    End Sub
+
+    Private Sub displayCalulatedLabel() 'Figures out total removed and displays it in a label
+        If CInt(Registration.GetItemsDeletedTotal()) = 0 Then
+            TitleRemovedLabel.Text = "0 Spy Objects Removed To Date"
+        ElseIf CInt(Registration.GetItemsDeletedTotal()) = 1 Then
+            TitleRemovedLabel.Text = "1 Spy Object Removed To Date"
+        Else
+            TitleRemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.GetItemsDeletedTotal())) _
+                                             & " Spy Objects Removed To Date"
+        End If
+
+        ' Places the count just right of the auto-sized title, pulled back 8 pixels to close the
+        ' gap; with the designer values 15 + 159 - 8 gives X 166, Y 17.
+        TitleRemovedLabel.Location = New Point(TitleLabel.Location.X + TitleLabel.Width - 8, TitleLabel.Location.Y)
+    End Sub
+
+End Class
