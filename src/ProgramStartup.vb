@@ -16,6 +16,8 @@ Friend Module ProgramStartup
 
     <STAThread()> Public Sub Main()
 
+        AppTraceSwitch = New TraceSwitch(AppSettings.ProductName, "Trace level of " & AppSettings.ProductName)
+        [SyncLock] = New Object
         Trace.Listeners.Add(New LogTraceListener)
 
         ' At Warning level TraceInfo is False, so the Info lines below are not written.
@@ -48,6 +50,9 @@ Friend Module ProgramStartup
         DefinitionRevision = CInt(loader.GetVersionId())
         LastUpdateStamp = loader.GetVersionDate()
 
+        MainForm = New FormMain
+        LiveUpdateForm = New FormLiveUpdate
+        UiInvoker = AddressOf MainForm.viewScanResults
         MainForm.Text = (ProductName & " - " & ProductVersion)
 
         Trace.WriteLineIf(AppTraceSwitch.TraceInfo, "Clearing Live Update Files")

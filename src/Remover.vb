@@ -37,6 +37,33 @@ Public Class Remover
     End Function
 
     ''' <summary>
+    ''' Removes each added object by its type, showing its progress on the given form. Types without
+    ''' a removal method (registry values, processes) are left and count as unremovable.
+    ''' </summary>
+    Public Sub removeDetectedSpyware(ByVal form As FormRemove)
+        form.RemoveProgressBar.Minimum = 0
+        form.RemoveProgressBar.Maximum = objList.Count
+        form.RemoveProgressBar.Value = 0
+        For Each so As SpyObject In objList
+            form.RemovingLabel.Text = "Removing: " & so.item
+            Application.DoEvents()
+            Select Case so.type
+                Case AppSettings.AppSetting01
+                    RemoveFile(so)
+                Case AppSettings.AppSetting02
+                    RemoveDirectory(so)
+                Case AppSettings.AppSetting03
+                    RemoveHost(so)
+                Case AppSettings.AppSetting04
+                    RemoveRegKey(so)
+            End Select
+            form.RemoveProgressBar.Value += 1
+            form.ProgressLabel.Text = "Spy Objects Removed: " & iRCount
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The owning process is killed first because the file of a running executable cannot be
     ''' deleted.
     ''' </summary>

@@ -11,7 +11,8 @@ Module ScanQueues
     Public ReportQueue As Queue
     Public ReadQueue As Queue
 
-    Private qList() As Queue
+    ' Made once and shared by the loader's thread and the readers, so each is synchronized.
+    Private qList() As Queue = {Queue.Synchronized(New Queue), Queue.Synchronized(New Queue), Queue.Synchronized(New Queue)}
     Private qCount As Integer
 
     Private qRegistryReader As ScanQReader
@@ -21,6 +22,43 @@ Module ScanQueues
 
     Private RegistryReaderThreadList() As Thread
     Public StopRequested As Boolean
+
+    ''' <summary>
+    ''' Queues an object for the reader of its type: registry keys and values for the registry
+    ''' reader, hosts entries for the hosts reader, files, folders and processes for the file reader.
+    ''' </summary>
+    Public Sub Add(ByVal so As SpyObject)
+        Select Case so.type
+            Case AppSettings.AppSetting04, AppSettings.AppSetting05
+                qList(0).Enqueue(so)
+            Case AppSettings.AppSetting01, AppSettings.AppSetting02, AppSettings.AppSetting06
+                qList(1).Enqueue(so)
+            Case AppSettings.AppSetting03
+                qList(2).Enqueue(so)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Starts the registry, file and hosts readers, each on its own thread and its own queue.
+    ''' </summary>
+    Public Sub CheckInternet()
+        qRegistryReader = New ScanQReader()
+        qFileReader = New ScanQReader()
+        qHostReader = New ScanQReader()
+        qReaderList = New ScanQReader() {qRegistryReader, qFileReader, qHostReader}
+        For qCount = 0 To qReaderList.Length - 1
+            qReaderList(qCount).Items = qList(qCount)
+        Next
+        flagcount = qReaderList.Length
+
+        RegistryReaderThread = New Thread(AddressOf qRegistryReader.readQ)
+        FileReaderThread = New Thread(AddressOf qFileReader.readQ)
+        HostReaderThread = New Thread(AddressOf qHostReader.readQ)
+        For Each t As Thread In New Thread() {RegistryReaderThread, FileReaderThread, HostReaderThread}
+            t.IsBackground = True
+            t.Start()
+        Next
+    End Sub
 
     Public Sub ClearAll()
         For Each q As Queue In qList
@@ -46,6 +84,6 @@ Module ScanQueues
     End Function
 
     Public Sub ReleaseWorker()
-        flagcount = flagcount - 1
+        Interlocked.Decrement(flagcount)
     End Sub
 End Module

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Tag names used in the definition XML. Field names differ from the tag text: Value is "obj", Name
-''' is "item", Source is "type" and Category is "spy". The get_ and set_ names in SpyObject follow
-''' the tag text.
+''' is "item", Source is "type" and Category is "spy". The property names in SpyObject follow the
+''' tag text.
 ''' </summary>
 Public Class XMLSchema
     'XML Schema
@@ -29,87 +29,96 @@ End Class
 
 Public Class SpyObject
 
-    Private ID As String
+    Private myId As String
     Private myValue As String
     Private myName As String
     Private myThreat As String
     Private mySource As String
     Private myCategory As String
-    Private desc As String
-    Private catdesc As String
-    Private threatdesc As String
+    Private myDesc As String
+    Private myCatDesc As String
+    Private myThreatDesc As String
 
-    Public Function get_id() As String
-        Return ID
-    End Function
+    Public Property id() As String
+        Get
+            Return myId
+        End Get
+        Set(ByVal x As String)
+            myId = x
+        End Set
+    End Property
 
-    Public Sub set_id(ByVal x As String)
-        ID = x
-    End Sub
+    Public Property value() As String
+        Get
+            Return myValue
+        End Get
+        Set(ByVal x As String)
+            myValue = x
+        End Set
+    End Property
 
-    Public Function get_value() As String
-        Return myValue
-    End Function
+    Public Property item() As String
+        Get
+            Return myName
+        End Get
+        Set(ByVal x As String)
+            myName = x
+        End Set
+    End Property
 
-    Public Sub set_value(ByVal x As String)
-        myValue = x
-    End Sub
+    Public Property [type]() As String
+        Get
+            Return mySource
+        End Get
+        Set(ByVal x As String)
+            mySource = x
+        End Set
+    End Property
 
-    Public Function get_item() As String
-        Return myName
-    End Function
+    Public Property spy() As String
+        Get
+            Return myCategory
+        End Get
+        Set(ByVal x As String)
+            myCategory = x
+        End Set
+    End Property
 
-    Public Sub set_item(ByVal x As String)
-        myName = x
-    End Sub
+    Public Property threat() As String
+        Get
+            Return myThreat
+        End Get
+        Set(ByVal x As String)
+            myThreat = x
+        End Set
+    End Property
 
-    Public Function get_type() As String
-        Return mySource
-    End Function
+    Public Property desc() As String
+        Get
+            Return myDesc
+        End Get
+        Set(ByVal x As String)
+            myDesc = x
+        End Set
+    End Property
 
-    Public Sub set_type(ByVal x As String)
-        mySource = x
-    End Sub
+    Public Property catdesc() As String
+        Get
+            Return myCatDesc
+        End Get
+        Set(ByVal x As String)
+            myCatDesc = x
+        End Set
+    End Property
 
-    Public Function get_spy() As String
-        Return myCategory
-    End Function
-
-    Public Sub set_spy(ByVal x As String)
-        myCategory = x
-    End Sub
-
-    Public Function get_threat() As String
-        Return myThreat
-    End Function
-
-    Public Sub set_threat(ByVal x As String)
-        myThreat = x
-    End Sub
-
-    Public Function get_desc() As String
-        Return desc
-    End Function
-
-    Public Sub set_desc(ByVal x As String)
-        desc = x
-    End Sub
-
-    Public Function get_catdesc() As String
-        Return catdesc
-    End Function
-
-    Public Sub set_catdesc(ByVal x As String)
-        catdesc = x
-    End Sub
-
-    Public Function get_threatdesc() As String
-        Return threatdesc
-    End Function
-
-    Public Sub set_threatdesc(ByVal x As String)
-        threatdesc = x
-    End Sub
+    Public Property threatdesc() As String
+        Get
+            Return myThreatDesc
+        End Get
+        Set(ByVal x As String)
+            myThreatDesc = x
+        End Set
+    End Property
 
     ''' <summary>
     ''' Copies all nine fields. A field added to the class must also be set here, or copies will
@@ -117,15 +126,15 @@ Public Class SpyObject
     ''' </summary>
     Public Function duplicate() As SpyObject
         Dim x As New SpyObject()
-        x.set_threatdesc(threatdesc)
-        x.set_catdesc(catdesc)
-        x.set_desc(desc)
-        x.set_id(ID)
-        x.set_item(myName)
-        x.set_spy(myCategory)
-        x.set_threat(myThreat)
-        x.set_type(mySource)
-        x.set_value(myValue)
+        x.threatdesc = myThreatDesc
+        x.catdesc = myCatDesc
+        x.desc = myDesc
+        x.id = myId
+        x.item = myName
+        x.spy = myCategory
+        x.threat = myThreat
+        x.type = mySource
+        x.value = myValue
         Return x
     End Function
 

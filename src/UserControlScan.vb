@@ -52,6 +52,49 @@ Public Class UserControlScan
 
     End Sub
 
+    ''' <summary>
+    ''' Shows the object being scanned and adds count to the Scanned figure of its type. Reader
+    ''' threads call it, so the work is posted to the UI thread.
+    ''' </summary>
+    Public Sub updateScanView(ByVal value As String, ByVal type As String, ByVal count As Integer)
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of String, String, Integer)(AddressOf updateScanView), value, type, count)
+            Exit Sub
+        End If
+        CurrentObjectLabel.Text = value
+        Dim figure As Label = figureFor(type, ProcessesScannedLabel, FilesScannedLabel, RegistryKeysScannedLabel)
+        figure.Text = CInt(figure.Text) + count
+    End Sub
+
+    ''' <summary>
+    ''' Lists a detection in the column order of the results list and adds one to the Detected figure
+    ''' of its type, on the UI thread.
+    ''' </summary>
+    Public Sub updateDetectView(ByVal so As SpyObject)
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of SpyObject)(AddressOf updateDetectView), so)
+            Exit Sub
+        End If
+        DetectedSpywareList.Items.Add(New ListViewItem(New String() {so.item, so.type, so.spy, so.value, so.threat, so.desc, so.catdesc}))
+        Dim figure As Label = figureFor(so.type, ProcessesDetectedLabel, FilesDetectedLabel, RegistryKeysDetectedLabel)
+        figure.Text = CInt(figure.Text) + 1
+    End Sub
+
+    ''' <summary>
+    ''' Processes count under Memory, registry keys and values under Registry, the rest under File
+    ''' System.
+    ''' </summary>
+    Private Function figureFor(ByVal type As String, ByVal memory As Label, ByVal fileSystem As Label, ByVal registry As Label) As Label
+        Select Case type
+            Case AppSettings.AppSetting06
+                Return memory
+            Case AppSettings.AppSetting04, AppSettings.AppSetting05
+                Return registry
+            Case Else
+                Return fileSystem
+        End Select
+    End Function
+
     Private Sub lblStopScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopScanButton.Click
         ' Only sets the flag; nothing here waits for the scan to end.
         ScanQueues.StopRequested = True
