@@ -1,0 +1,68 @@
+Imports System.IO
+Imports ICSharpCode.SharpZipLib.GZip
+
+''' <summary>
+''' What the tests share: an install folder that they make, definitions written in the program's
+''' format, and the main window's parts that the scan threads reach, joined as Main joins them.
+''' </summary>
+Friend Module TestData
+
+    Public Const VersionTag As String = "<version id=""5"" date=""December 01, 2026"">"
+
+    ''' <summary>Makes an empty install folder under the temp folder and points the program at it.</summary>
+    Public Function MakeInstallDir() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "unit testing")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        AppSettings.InstallDir = dir
+        Return dir
+    End Function
+
+    ''' <summary>Writes a definitions file: 31 raw bytes, then gzip of the lines.</summary>
+    Public Sub WriteDefinitions(ByVal file As String, ByVal ParamArray lines() As String)
+        Using output As FileStream = IO.File.Create(file)
+            output.Write(New Byte(30) {}, 0, 31)
+            Using writer As New StreamWriter(New GZipOutputStream(output))
+                For Each line As String In lines
+                    writer.WriteLine(line)
+                Next
+            End Using
+        End Using
+    End Sub
+
+    Public Function SpyLine(ByVal id As Integer, ByVal type As String, ByVal value As String) As String
+        Return "<SpyObject><id>" & id & "</id><obj><![CDATA[" & value & "]]></obj><item>Spy" & id & _
+               "</item><type>" & type & "</type><spy>Adware</spy><threat>High</threat><description>d</description>" & _
+               "<catdesc>c</catdesc><threatdesc>t</threatdesc></SpyObject>"
+    End Function
+
+    Public Function Spy(ByVal id As Integer, ByVal type As String, ByVal value As String) As SpyObject
+        Dim so As New SpyObject
+        so.id = CStr(id)
+        so.item = "Spy" & id
+        so.type = type
+        so.value = value
+        so.spy = "Adware"
+        so.threat = "High"
+        Return so
+    End Function
+
+    ''' <summary>Creates what Main creates, with a window handle for the readers to post to.</summary>
+    Public Sub StartProgram()
+        ProgramStartup.AppTraceSwitch = New TraceSwitch("SpySifter", "tests")
+        ProgramStartup.[SyncLock] = New Object
+        ProgramStartup.MainForm = New FormMain
+        ProgramStartup.MainForm.ucScan = New UserControlScan
+        ProgramStartup.MainForm.ignoreList = New Ignore
+        ProgramStartup.UiInvoker = AddressOf ProgramStartup.MainForm.viewScanResults
+        ProgramStartup.Detections = New Detected
+        Dim handle As IntPtr = ProgramStartup.MainForm.Handle
+    End Sub
+
+    Public Function MakeFile(ByVal file As String) As String
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        IO.File.WriteAllText(file, "spy")
+        Return file
+    End Function
+
+End Module
