@@ -44,9 +44,7 @@ Class ObjectValidator
                 Case AppSetting03
                     Return hostsHold(AppSetting18, so.value) OrElse hostsHold(AppSetting19, so.value)
                 Case AppSetting04
-                    ' Nothing means that the key does not exist; a key without a default value
-                    ' gives the empty string.
-                    Return Registry.GetValue(so.value, "", "") IsNot Nothing
+                    Return keyExists(so.value)
                 Case AppSetting05
                     Dim split As Integer = so.value.LastIndexOf("\")
                     Return Registry.GetValue(so.value.Substring(0, split), so.value.Substring(split + 1), Nothing) IsNot Nothing
@@ -57,6 +55,26 @@ Class ObjectValidator
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceWarning, "Unable to Check Object: " & so.item & " @ " & so.value & ": " & ex.Message)
         End Try
         Return False
+    End Function
+
+    ''' <summary>
+    ''' True when the key HIVE\path opens. Registry.GetValue cannot tell here: Mono's gives the
+    ''' default value for a missing key.
+    ''' </summary>
+    Private Function keyExists(ByVal path As String) As Boolean
+        Dim split As Integer = path.IndexOf("\")
+        Dim hive As RegistryKey
+        Select Case UCase(path.Substring(0, split))
+            Case "HKEY_CLASSES_ROOT" : hive = Registry.ClassesRoot
+            Case "HKEY_CURRENT_USER" : hive = Registry.CurrentUser
+            Case "HKEY_CURRENT_CONFIG" : hive = Registry.CurrentConfig
+            Case "HKEY_LOCAL_MACHINE" : hive = Registry.LocalMachine
+            Case "HKEY_USERS" : hive = Registry.Users
+            Case Else : Return False
+        End Select
+        Using key As RegistryKey = hive.OpenSubKey(path.Substring(split + 1))
+            Return key IsNot Nothing
+        End Using
     End Function
 
     ''' <summary>

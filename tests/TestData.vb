@@ -47,17 +47,36 @@ Friend Module TestData
         Return so
     End Function
 
-    ''' <summary>Creates what Main creates, with a window handle for the readers to post to.</summary>
+    ''' <summary>
+    ''' Creates what Main creates and shows the main window, whose Load builds the panels; the
+    ''' install folder and its definitions come first.
+    ''' </summary>
     Public Sub StartProgram()
         ProgramStartup.AppTraceSwitch = New TraceSwitch("SpySifter", "tests")
         ProgramStartup.[SyncLock] = New Object
-        ProgramStartup.MainForm = New FormMain
-        ProgramStartup.MainForm.ucScan = New UserControlScan
-        ProgramStartup.MainForm.ignoreList = New Ignore
-        ProgramStartup.UiInvoker = AddressOf ProgramStartup.MainForm.viewScanResults
         ProgramStartup.Detections = New Detected
-        Dim handle As IntPtr = ProgramStartup.MainForm.Handle
+        ProgramStartup.MainForm = New FormMain
+        ProgramStartup.LiveUpdateForm = New FormLiveUpdate
+        ProgramStartup.UiInvoker = AddressOf ProgramStartup.MainForm.viewScanResults
+        ProgramStartup.MainForm.Show()
+        ProgramStartup.MainForm.ignoreList = New Ignore
     End Sub
+
+    Public Sub StopProgram()
+        ScanQueues.StopRequested = True
+        ProgramStartup.MainForm.Dispose()
+    End Sub
+
+    ''' <summary>Runs the window's events until the condition holds; False after 20 seconds.</summary>
+    Public Function PumpUntil(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim deadline As Date = Now.AddSeconds(20)
+        While Not condition()
+            If Now > deadline Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return True
+    End Function
 
     Public Function MakeFile(ByVal file As String) As String
         Directory.CreateDirectory(Path.GetDirectoryName(file))

@@ -1,42 +1,111 @@
 Imports System
 Imports NUnit.Framework
+Imports Microsoft.Win32
 <TestFixture()> Public Class ScanTests
     Dim objDefs As DatabaseLoader
     Dim objScan As ObjectValidator
     Dim spyObj As SpyObject
+    Dim installDir As String
 
     ''' <summary>
     ''' This runs once before any test in the fixture. The install directory is set before the
     ''' loader is constructed, so construction happens with the test path already in place. The
-    ''' single loader is shared by every test.
+    ''' single loader is shared by every test. The folder is one that the test makes, with the
+    ''' definitions that the scan job reads.
     ''' </summary>
     <TestFixtureSetUp()> Public Sub InitFixture()
-        AppSettings.InstallDir = "c:\unit testing"
+        installDir = TestData.MakeInstallDir()
+        TestData.WriteDefinitions(installDir & "\" & AppSettings.AppSetting20, TestData.VersionTag, _
+            TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\scan\present.exe"), _
+            TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\scan\absent.exe"), _
+            TestData.SpyLine(3, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present"), _
+            TestData.SpyLine(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"), _
+            "</version>")
         objDefs = New DatabaseLoader()
     End Sub
 
     <SetUp()> Public Sub InitTest()
-
+        TestData.StartProgram()
+        ' The Detected figures start at 0, as a scan's Init sets them.
+        With ProgramStartup.MainForm.ucScan
+            .ProcessesDetectedLabel.Text = "0" : .FilesDetectedLabel.Text = "0" : .RegistryKeysDetectedLabel.Text = "0"
+        End With
+        objScan = New ObjectValidator()
     End Sub
 
     <TearDown()> Public Sub DisposeTest()
-
+        TestData.StopProgram()
+        Registry.CurrentUser.DeleteSubKeyTree("Software\ScanTests", False)
     End Sub
+
+    ''' <summary>Validates the object and says whether it was detected.</summary>
+    Private Function Detects(ByVal type As String, ByVal value As String) As Boolean
+        spyObj = TestData.Spy(ProgramStartup.Detections.Count + 1, type, value)
+        Dim before As Integer = ProgramStartup.Detections.Count
+        objScan.insertDisplay(spyObj)
+        Return ProgramStartup.Detections.Count > before
+    End Function
 
     <Test()> Public Sub TestScanFile()
-
+        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
+        Assert.IsTrue(Detects(AppSettings.AppSetting01, "%temp%\scan\present.exe"))
+        Assert.AreEqual(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"), spyObj.value.Replace("\", "/"), "the path is expanded for removal")
+        Assert.IsFalse(Detects(AppSettings.AppSetting01, "%temp%\scan\absent.exe"))
     End Sub
     <Test()> Public Sub TestScanDir()
-
+        IO.Directory.CreateDirectory(IO.Path.Combine(AppSettings.AppSetting14, "scan", "PresentFolder"))
+        Assert.IsTrue(Detects(AppSettings.AppSetting02, "%temp%\scan\PresentFolder"))
+        Assert.IsFalse(Detects(AppSettings.AppSetting02, "%temp%\scan\AbsentFolder"))
     End Sub
     <Test()> Public Sub TestScanHost()
-
+        TestData.MakeFile(AppSettings.AppSetting18.Replace("\", "/"))
+        IO.File.WriteAllLines(AppSettings.AppSetting18.Replace("\", "/"), New String() {"127.0.0.1 present.example", "# 127.0.0.1 commented.example"})
+        Assert.IsTrue(Detects(AppSettings.AppSetting03, "present.example"))
+        Assert.IsFalse(Detects(AppSettings.AppSetting03, "commented.example"), "a commented-out line")
+        Assert.IsFalse(Detects(AppSettings.AppSetting03, "absent.example"))
     End Sub
     <Test()> Public Sub TestScanRegKey()
-
+        Registry.CurrentUser.CreateSubKey("Software\ScanTests\Present").Close()
+        Assert.IsTrue(Detects(AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
+        Assert.IsFalse(Detects(AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
     End Sub
     <Test()> Public Sub TestScanRegValue()
+        Registry.CurrentUser.CreateSubKey("Software\ScanTests").SetValue("Present", "spy.exe")
+        Assert.IsTrue(Detects(AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
+        Assert.IsFalse(Detects(AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
+    End Sub
 
+    <Test()> Public Sub TestScanProcess()
+        Dim running As String = Process.GetCurrentProcess().ProcessName
+        Assert.IsTrue(Detects(AppSettings.AppSetting06, running))
+        Assert.IsFalse(Detects(AppSettings.AppSetting06, "no-such-process"))
+        spyObj.value = running
+        spyObj.id = Nothing
+        objScan.insertDisplay(spyObj)
+        Assert.AreEqual(1, ProgramStartup.Detections.Count, "a running process without an id is only scanned")
+    End Sub
+
+    ''' <summary>
+    ''' The job: Start Scan loads the definitions, the readers find the present objects but the
+    ''' ignored one, and the Scan Results panel opens with them.
+    ''' </summary>
+    <Test()> Public Sub TestScanJob()
+        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
+        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "ignored.exe"))
+        Registry.CurrentUser.CreateSubKey("Software\ScanTests\Present").Close()
+        ProgramStartup.MainForm.ignoreList.Add(TestData.Spy(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"))
+
+        ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
+        Dim results As ListView = ProgramStartup.MainForm.ucResults.DetectedSpywareList
+        Assert.IsTrue(TestData.PumpUntil(Function() ScanQueues.AllWorkersDone() AndAlso results.Items.Count > 0), "the results panel opens")
+
+        Assert.AreEqual(2, ProgramStartup.Detections.Count)
+        Assert.IsNotNull(ProgramStartup.Detections.GetItem(1))
+        Assert.IsNotNull(ProgramStartup.Detections.GetItem(3))
+        Assert.AreEqual(2, results.Items.Count)
+        Assert.AreEqual(2, ProgramStartup.MainForm.ucScan.DetectedSpywareList.Items.Count)
+        Assert.AreEqual("1", ProgramStartup.MainForm.ucScan.RegistryKeysDetectedLabel.Text)
+        Assert.AreEqual("3", ProgramStartup.MainForm.ucScan.FilesScannedLabel.Text.Substring(0, 1), "three files scanned")
     End Sub
 
 End Class
@@ -45,33 +114,16 @@ End Class
     Dim objDefs As DatabaseLoader
 
     <TestFixtureSetUp()> Public Sub Init()
-        AppSettings.InstallDir = "c:\unit testing"
+        TestData.WriteDefinitions(TestData.MakeInstallDir() & "\" & AppSettings.AppSetting20, TestData.VersionTag, "</version>")
+        ProgramStartup.AppTraceSwitch = New TraceSwitch("SpySifter", "tests")
         objDefs = New DatabaseLoader()
     End Sub
 
     <Test()> Public Sub TestGetVersionId()
-        ' In VB a Nothing string compares equal to "", so each check fails for both a null and an
-        ' empty id. And does not short-circuit, so GetVersionId is called twice.
-        Assert.IsTrue(objDefs.GetVersionId() <> "" And objDefs.GetVersionId() <> Nothing, "DB Version ID is an Empty String or Nothing")
+        Assert.AreEqual("5", objDefs.GetVersionId())
     End Sub
 
     <Test()> Public Sub TestGetVersionDate()
-        Assert.IsTrue(objDefs.GetVersionDate() <> "" And objDefs.GetVersionDate() <> Nothing, "DB Version Date is an Empty String or Nothing")
-    End Sub
-
-    <Test()> Public Sub TestScanFile()
-
-    End Sub
-    <Test()> Public Sub TestScanDir()
-
-    End Sub
-    <Test()> Public Sub TestScanHost()
-
-    End Sub
-    <Test()> Public Sub TestScanRegKey()
-
-    End Sub
-    <Test()> Public Sub TestScanRegValue()
-
+        Assert.AreEqual("December 01, 2026", objDefs.GetVersionDate())
     End Sub
 End Class
