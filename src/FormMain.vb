@@ -138,7 +138,7 @@ Public Class FormMain
         ucSettings.BringToFront()
     End Sub
 
-    Private Sub lblUpdates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdatesLabel.Click
+    Public Sub lblUpdates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdatesLabel.Click
         ucUpdates.BringToFront()
         Call SetTitleText(UpdatesLabel)
         ucUpdates.Init()

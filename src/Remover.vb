@@ -237,16 +237,16 @@ Public Class Remover
         For Each p In Process.GetProcesses()
             ' System and Idle are skipped. Paths are compared case-insensitively and ignoring
             ' surrounding spaces.
-            If (p.ProcessName <> "System") And (p.ProcessName <> "Idle") Then
-                Try
+            Try
+                If (p.ProcessName <> "System") And (p.ProcessName <> "Idle") Then
                     If (LCase(Trim(p.MainModule.FileName)) = LCase(Trim(fileName))) Then
                         Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Killed Process: " & p.MainModule.FileName)
                         p.Kill()
                     End If
-                Catch accessEx As System.ComponentModel.Win32Exception
-                    'skip processes that cannot be inspected
-                End Try
-            End If
+                End If
+            Catch accessEx As Exception
+                'skip processes that cannot be inspected or have exited
+            End Try
         Next
         ' Kill does not wait for the process to end, so this pause gives it time to release the
         ' file before the delete.

@@ -81,7 +81,7 @@ Partial Class UserControlGeneralSettings
         Me.LiveUpdateCheckBox.Name = "chkLiveUpdateOnLoad"
         Me.LiveUpdateCheckBox.Size = New System.Drawing.Size(288, 24)
         Me.LiveUpdateCheckBox.TabIndex = 53
-        Me.LiveUpdateCheckBox.Text = "Run Live Update when Spyifter Loads"
+        Me.LiveUpdateCheckBox.Text = "Run Live Update when SpySifter Loads"
         '
         'ScanOnLoadCheckBox
         '

@@ -33,7 +33,7 @@ Public Class UserControlGeneralSettings
     ''' Indeterminate falls to the Else branch and is stored as off; the same applies to the two
     ''' handlers below.
     ''' </summary>
-    Private Sub StartupCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StartupCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartupCheckBox.CheckedChanged
         If StartupCheckBox.CheckState = CheckState.Checked Then
             Registration.StartupEnabled(True)
         Else
@@ -41,7 +41,7 @@ Public Class UserControlGeneralSettings
         End If
     End Sub
 
-    Private Sub ScanOnLoadCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ScanOnLoadCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScanOnLoadCheckBox.CheckedChanged
         If ScanOnLoadCheckBox.CheckState = CheckState.Checked Then
             Registration.setLoadScan(True)
         Else
@@ -49,11 +49,15 @@ Public Class UserControlGeneralSettings
         End If
     End Sub
 
-    Private Sub LiveUpdateCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LiveUpdateCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LiveUpdateCheckBox.CheckedChanged
         If LiveUpdateCheckBox.CheckState = CheckState.Checked Then
             Registration.setLoadUpdate(True)
         Else
             Registration.setLoadUpdate(False)
         End If
+    End Sub
+
+    Private Sub RunUpdateNowLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RunUpdateNowLabel.Click
+        ProgramStartup.MainForm.lblUpdates_Click(Nothing, Nothing)
     End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class UserControlIgnore
         For Each key In ig.GetKeys()
             so = ig.GetItem(key)
             ' The object's id is stored as the image index so that Remove can read it back.
-            lvi = New ListViewItem(so.item, so.id)
+            lvi = New ListViewItem(so.item, CInt(so.id))
             IgnoreListView.Items.Add(lvi)
             lvi.SubItems.Add(so.type)
             lvi.SubItems.Add(so.spy)

@@ -62,7 +62,7 @@ Partial Public Class UserControlSettings
         Me.GeneralSettingsLink.LinkColor = System.Drawing.Color.SteelBlue
         Me.GeneralSettingsLink.Location = New System.Drawing.Point(208, 136)
         Me.GeneralSettingsLink.Name = "lnkGeneralSettings"
-        Me.GeneralSettingsLink.Size = New System.Drawing.Size(136, 16)
+        Me.GeneralSettingsLink.Size = New System.Drawing.Size(136, 20)
         Me.GeneralSettingsLink.TabIndex = 58
         Me.GeneralSettingsLink.TabStop = True
         Me.GeneralSettingsLink.Text = "General Settings"
@@ -77,7 +77,7 @@ Partial Public Class UserControlSettings
         Me.IgnoreListLink.LinkColor = System.Drawing.Color.SteelBlue
         Me.IgnoreListLink.Location = New System.Drawing.Point(198, 196)
         Me.IgnoreListLink.Name = "lnkIgnoreList"
-        Me.IgnoreListLink.Size = New System.Drawing.Size(157, 16)
+        Me.IgnoreListLink.Size = New System.Drawing.Size(157, 20)
         Me.IgnoreListLink.TabIndex = 59
         Me.IgnoreListLink.TabStop = True
         Me.IgnoreListLink.Text = "Spyware Ignore List"
@@ -92,7 +92,7 @@ Partial Public Class UserControlSettings
         Me.RestoreLink.LinkColor = System.Drawing.Color.SteelBlue
         Me.RestoreLink.Location = New System.Drawing.Point(198, 256)
         Me.RestoreLink.Name = "lnkRestore"
-        Me.RestoreLink.Size = New System.Drawing.Size(157, 16)
+        Me.RestoreLink.Size = New System.Drawing.Size(157, 20)
         Me.RestoreLink.TabIndex = 60
         Me.RestoreLink.TabStop = True
         Me.RestoreLink.Text = "System Restore"

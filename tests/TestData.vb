@@ -78,6 +78,11 @@ Friend Module TestData
         Return True
     End Function
 
+    ''' <summary>Clicks a label, link or check box as a user does, through its Click event.</summary>
+    Public Sub Click(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
     Public Function MakeFile(ByVal file As String) As String
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         IO.File.WriteAllText(file, "spy")

@@ -1,0 +1,122 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports NUnit.Framework
+
+''' <summary>
+''' The Scan Results panel, removal, the Removal Report, the statistics and the ignore list, driven
+''' through the panels as a user drives them.
+''' </summary>
+<TestFixture()> Public Class RemovalTests
+    Private Const ProductKey As String = "Software\Rennetor Security Software\SpySifter"
+    Private dir As String
+
+    <SetUp()> Public Sub StartEach()
+        TestData.WriteDefinitions(TestData.MakeInstallDir() & "\" & AppSettings.AppSetting20, TestData.VersionTag, "</version>")
+        Registry.LocalMachine.DeleteSubKeyTree(ProductKey, False)
+        dir = Path.Combine(AppSettings.AppSetting14, "removal")
+        TestData.StartProgram()
+    End Sub
+
+    <TearDown()> Public Sub StopEach()
+        TestData.StopProgram()
+        Registry.CurrentUser.DeleteSubKeyTree("Software\RemovalTests", False)
+    End Sub
+
+    ''' <summary>Puts the objects in the detections and opens the Scan Results panel.</summary>
+    Private Function ShowResults(ByVal ParamArray found() As SpyObject) As ListView
+        ProgramStartup.Detections = New Detected
+        For Each so As SpyObject In found
+            ProgramStartup.Detections.Add(so)
+        Next
+        ProgramStartup.MainForm.lblResults_Click(Nothing, Nothing)
+        Return ProgramStartup.MainForm.ucResults.DetectedSpywareList
+    End Function
+
+    Private Function Row(ByVal list As ListView, ByVal value As String) As ListViewItem
+        For Each item As ListViewItem In list.Items
+            If item.SubItems(3).Text = value Then Return item
+        Next
+        Return Nothing
+    End Function
+
+    <Test()> Public Sub TestRemoveCheckedAndReport()
+        Dim a As String = TestData.MakeFile(Path.Combine(dir, "a.exe"))
+        Dim b As String = TestData.MakeFile(Path.Combine(dir, "b.exe"))
+        Dim kept As String = TestData.MakeFile(Path.Combine(dir, "kept.exe"))
+        Registry.CurrentUser.CreateSubKey("Software\RemovalTests\Key").Close()
+        Dim list As ListView = ShowResults(TestData.Spy(1, AppSettings.AppSetting01, a), TestData.Spy(2, AppSettings.AppSetting01, b), _
+            TestData.Spy(3, AppSettings.AppSetting01, kept), TestData.Spy(4, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\RemovalTests\Key"))
+        Assert.AreEqual(4, list.CheckedItems.Count, "every row starts checked")
+        Row(list, kept).Checked = False
+
+        TestData.Click(ProgramStartup.MainForm.ucResults.RemoveSpywareButton)
+
+        Assert.IsFalse(File.Exists(a) Or File.Exists(b), "the checked files are gone")
+        Assert.IsTrue(File.Exists(kept), "the unchecked file stays")
+        Assert.IsNull(Registry.CurrentUser.OpenSubKey("Software\RemovalTests\Key"), "the key is gone")
+        With ProgramStartup.MainForm.ucReport
+            Assert.AreEqual(New String() {"4", "3", "1"}, New String() {.DetectedLabel.Text, .RemovedLabel.Text, .UnRemovableLabel.Text})
+            Assert.AreEqual("3 Spy Objects Removed", .TitleRemovedLabel.Text)
+            StringAssert.StartsWith(Now.ToString("MMMM dd, yyyy"), .RemovalDateTimeLabel.Text)
+        End With
+
+        ' A second scan and removal add to the totals, which the System Summary shows.
+        ShowResults(TestData.Spy(3, AppSettings.AppSetting01, kept))
+        TestData.Click(ProgramStartup.MainForm.ucResults.RemoveSpywareButton)
+        ProgramStartup.MainForm.lblSummary_Click(Nothing, Nothing)
+        With ProgramStartup.MainForm.ucSystemSummary
+            Assert.AreEqual("5", .ItemsDetectedToDateValue.Text)
+            Assert.AreEqual("4", .ItemsRemovedToDateValue.Text)
+            Assert.AreEqual("1 item detected", .LastResultDetectedValue.Text)
+            Assert.AreEqual("1 item removed", .LastResultRemovedValue.Text)
+            StringAssert.StartsWith(Now.ToString("MMMM dd, yyyy"), .LastScanValue.Text)
+        End With
+    End Sub
+
+    <Test()> Public Sub TestStatisticsBeforeAnyRun()
+        ProgramStartup.MainForm.lblSummary_Click(Nothing, Nothing)
+        With ProgramStartup.MainForm.ucSystemSummary
+            Assert.AreEqual(New String() {"Never", "0", "0", "0 items detected", "0 items removed"}, _
+                New String() {.LastScanValue.Text, .ItemsDetectedToDateValue.Text, .ItemsRemovedToDateValue.Text, .LastResultDetectedValue.Text, .LastResultRemovedValue.Text})
+        End With
+    End Sub
+
+    ''' <summary>A hosts entry is commented out; a registry value has no removal method and stays.</summary>
+    <Test()> Public Sub TestRemoveHostAndUnremovableValue()
+        Dim hosts As String = AppSettings.AppSetting18.Replace("\", "/")
+        TestData.MakeFile(hosts)
+        File.WriteAllLines(hosts, New String() {"127.0.0.1 spy.example", "127.0.0.1 other.example"})
+        Registry.CurrentUser.CreateSubKey("Software\RemovalTests").SetValue("Run", "spy.exe")
+        ShowResults(TestData.Spy(1, AppSettings.AppSetting03, "spy.example"), TestData.Spy(2, AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\RemovalTests\Run"))
+
+        TestData.Click(ProgramStartup.MainForm.ucResults.RemoveSpywareButton)
+
+        Assert.IsFalse(File.ReadAllText(hosts).Contains(vbLf & "127.0.0.1 spy.example") Or File.ReadAllText(hosts).StartsWith("127.0.0.1 spy.example"))
+        StringAssert.Contains("127.0.0.1 other.example", File.ReadAllText(hosts))
+        Assert.AreEqual("spy.exe", Registry.CurrentUser.OpenSubKey("Software\RemovalTests").GetValue("Run"))
+        Assert.AreEqual("1", ProgramStartup.MainForm.ucReport.UnRemovableLabel.Text)
+    End Sub
+
+    ''' <summary>
+    ''' A row put on the ignore list leaves the results, is on the list after a restart, shows in
+    ''' the Spyware Ignore List, and comes off it with Remove.
+    ''' </summary>
+    <Test()> Public Sub TestIgnoreFromResultsAndRemoveFromList()
+        Dim list As ListView = ShowResults(TestData.Spy(7, AppSettings.AppSetting01, Path.Combine(dir, "x.exe")), TestData.Spy(8, AppSettings.AppSetting01, Path.Combine(dir, "y.exe")))
+        Row(list, Path.Combine(dir, "x.exe")).Selected = True
+        ProgramStartup.MainForm.ucResults.AddToIgnoreMenuItem.PerformClick()
+
+        Assert.AreEqual(1, list.Items.Count)
+        Assert.AreEqual(1, ProgramStartup.Detections.Count)
+        Assert.IsTrue(New Ignore().Exists(TestData.Spy(7, AppSettings.AppSetting01, "")), "the list file holds it")
+
+        Dim panel As UserControlIgnore = ProgramStartup.MainForm.ucIgnoreList
+        panel.Init()
+        Assert.AreEqual("Spy7", panel.IgnoreListView.Items(0).Text)
+        panel.IgnoreListView.Items(0).Checked = True
+        TestData.Click(panel.RemoveLabel)
+        Assert.AreEqual(0, panel.IgnoreListView.Items.Count)
+        Assert.AreEqual(0, New Ignore().Count(), "the list file no longer holds it")
+    End Sub
+
+End Class
