@@ -153,8 +153,10 @@ Public Class FormLiveUpdate
             Dim client As New WebClient
             Dim stream As Stream = client.OpenRead(requestURI)
             Dim sReader As New StreamReader(stream)
-
-            Return sReader.ReadLine
+            Dim packageName As String = sReader.ReadLine
+            ' Closed, so the connection goes back to the two that a server allows.
+            sReader.Close()
+            Return packageName
 
         End Function
 
@@ -167,6 +169,7 @@ Public Class FormLiveUpdate
             Dim client As New WebClient
             Dim stream As Stream = client.OpenRead(requestURI)
             Dim sReader As New StreamReader(stream)
+            sReader.Close()
 
         End Sub
 
@@ -178,7 +181,9 @@ Public Class FormLiveUpdate
             Dim myResponse As WebResponse = myRequest.GetResponse
             Dim responseStream As Stream = myResponse.GetResponseStream
             Dim sReader As New StreamReader(responseStream)
-            Return CDec(sReader.ReadToEnd)
+            Dim version As String = sReader.ReadToEnd
+            myResponse.Close()
+            Return CDec(version)
         End Function
 
         Public Sub getPackage(ByVal url As String, ByVal pkg As String, ByVal desc As String)

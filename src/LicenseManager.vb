@@ -32,7 +32,10 @@ Friend Module LicenseManager
 
             StreamReader = New IO.StreamReader(Stream)
 
-            If CBool(StreamReader.ReadLine()) = True Then
+            Dim valid As Boolean = CBool(StreamReader.ReadLine())
+            StreamReader.Close()
+
+            If valid = True Then
 
                 MsgBox("Code is Valid. " & AppSettings.ProductName & " is now Registered.", MsgBoxStyle.OkOnly)
 
