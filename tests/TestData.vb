@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.IO
 Imports ICSharpCode.SharpZipLib.GZip
 
@@ -64,6 +65,7 @@ Friend Module TestData
 
     Public Sub StopProgram()
         ScanQueues.StopRequested = True
+        ProgramStartup.LiveUpdateForm.Dispose()
         ProgramStartup.MainForm.Dispose()
     End Sub
 
@@ -81,6 +83,50 @@ Friend Module TestData
     ''' <summary>Clicks a label, link or check box as a user does, through its Click event.</summary>
     Public Sub Click(ByVal target As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The texts of the message boxes that AnswerMessages answered, in order.</summary>
+    Public Messages As New List(Of String)
+    Private answers As New Queue(Of String)
+    Private answerer As Threading.Thread
+
+    ''' <summary>
+    ''' Answers the program's message boxes as a user would: the given buttons in order, then OK. A
+    ''' thread of its own watches for them, as the boxes hold the test's thread.
+    ''' </summary>
+    Public Sub AnswerMessages(ByVal ParamArray buttons() As String)
+        Messages.Clear()
+        answers = New Queue(Of String)(buttons)
+        If answerer Is Nothing Then
+            answerer = New Threading.Thread(AddressOf WatchForMessages)
+            answerer.IsBackground = True
+            answerer.Start()
+        End If
+    End Sub
+
+    Private Sub WatchForMessages()
+        While True
+            Threading.Thread.Sleep(100)
+            Try
+                For Each box As Form In New ArrayList(Application.OpenForms)
+                    If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
+                        box.Invoke(New Action(Of Form)(AddressOf Answer), box)
+                        Exit For
+                    End If
+                Next
+            Catch ex As Exception
+                ' A box that closed while it was looked at is answered already.
+            End Try
+        End While
+    End Sub
+
+    Private Sub Answer(ByVal box As Form)
+        If Not box.Visible Then Return
+        Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+        Dim answer As String = If(answers.Count > 0, answers.Dequeue(), "OK")
+        For Each button As Control In box.Controls
+            If TypeOf button Is Button AndAlso button.Text.Replace("&", "") = answer Then CType(button, Button).PerformClick()
+        Next
     End Sub
 
     Public Function MakeFile(ByVal file As String) As String

@@ -43,7 +43,9 @@ Module Server
     Private Sub Serve(ByVal state As Object)
         Using client As TcpClient = CType(state, TcpClient), stream As NetworkStream = client.GetStream()
             Dim reader As New StreamReader(stream, Encoding.ASCII)
-            Dim target As String = reader.ReadLine().Split(" "c)(1)
+            Dim requestLine As String = reader.ReadLine()
+            If requestLine Is Nothing Then Return
+            Dim target As String = requestLine.Split(" "c)(1)
             While reader.ReadLine() <> ""
             End While
             ' Through a proxy the target is the whole address.
