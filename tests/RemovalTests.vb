@@ -113,6 +113,10 @@ Imports NUnit.Framework
         Dim panel As UserControlIgnore = ProgramStartup.MainForm.ucIgnoreList
         panel.Init()
         Assert.AreEqual("Spy7", panel.IgnoreListView.Items(0).Text)
+        TestData.AnswerMessages()
+        TestData.Click(panel.RemoveLabel)
+        Assert.AreEqual(New String() {"No Spy Objects Selected"}, TestData.Messages.ToArray())
+        Assert.AreEqual(1, panel.IgnoreListView.Items.Count)
         panel.IgnoreListView.Items(0).Checked = True
         TestData.Click(panel.RemoveLabel)
         Assert.AreEqual(0, panel.IgnoreListView.Items.Count)
