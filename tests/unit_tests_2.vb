@@ -105,7 +105,8 @@ Imports Microsoft.Win32
         Assert.AreEqual(2, results.Items.Count)
         Assert.AreEqual(2, ProgramStartup.MainForm.ucScan.DetectedSpywareList.Items.Count)
         Assert.AreEqual("1", ProgramStartup.MainForm.ucScan.RegistryKeysDetectedLabel.Text)
-        Assert.AreEqual("3", ProgramStartup.MainForm.ucScan.FilesScannedLabel.Text.Substring(0, 1), "three files scanned")
+        Assert.AreEqual("3", ProgramStartup.MainForm.ucScan.FilesScannedLabel.Text, "three files scanned")
+        Assert.Greater(CInt(ProgramStartup.MainForm.ucScan.ProcessesScannedLabel.Text), 0, "the running processes are scanned")
     End Sub
 
 End Class
