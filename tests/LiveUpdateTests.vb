@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Net
-Imports Microsoft.Win32
 Imports NUnit.Framework
 
 ''' <summary>
@@ -40,14 +39,12 @@ Imports NUnit.Framework
 
     ''' <summary>The client has revision 5 with one object; the server has 1.0 and revision 6.</summary>
     <SetUp()> Public Sub StartEach()
-        Dim installDir As String = TestData.MakeInstallDir()
-        TestData.WriteDefinitions(installDir & "\" & AppSettings.AppSetting20, TestData.VersionTag, _
-            TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\update\old.exe"), "</version>")
+        TestData.Install(TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\update\old.exe"))
         File.WriteAllText(Path.Combine(serverData, "application.txt"), "1.0")
         newSpy = TestData.MakeFile(Path.Combine(AppSettings.AppSetting14, "update", "new.exe"))
         File.WriteAllLines(Path.Combine(serverData, "revisions", "6.xml"), New String() {"<version id=""6"" date=""December 14, 2026"">", _
             TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\update\new.exe"), "</version>"})
-        Registry.LocalMachine.DeleteSubKeyTree("Software\Rennetor Security Software\SpySifter", False)
+        TestData.ForgetSettings()
         AppSettings.DefinitionRevision = 5
         TestData.StartProgram()
     End Sub

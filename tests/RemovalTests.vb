@@ -7,12 +7,11 @@ Imports NUnit.Framework
 ''' through the panels as a user drives them.
 ''' </summary>
 <TestFixture()> Public Class RemovalTests
-    Private Const ProductKey As String = "Software\Rennetor Security Software\SpySifter"
     Private dir As String
 
     <SetUp()> Public Sub StartEach()
-        TestData.WriteDefinitions(TestData.MakeInstallDir() & "\" & AppSettings.AppSetting20, TestData.VersionTag, "</version>")
-        Registry.LocalMachine.DeleteSubKeyTree(ProductKey, False)
+        TestData.Install()
+        TestData.ForgetSettings()
         dir = Path.Combine(AppSettings.AppSetting14, "removal")
         TestData.StartProgram()
     End Sub

@@ -7,8 +7,8 @@ Imports NUnit.Framework
     Private Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
 
     <SetUp()> Public Sub StartEach()
-        TestData.WriteDefinitions(TestData.MakeInstallDir() & "\" & AppSettings.AppSetting20, TestData.VersionTag, "</version>")
-        Registry.LocalMachine.DeleteSubKeyTree("Software\Rennetor Security Software\SpySifter", False)
+        TestData.Install()
+        TestData.ForgetSettings()
         TestData.StartProgram()
     End Sub
 
@@ -54,7 +54,7 @@ Imports NUnit.Framework
         File.WriteAllText(marker, "")
         Registration.adg()
         Assert.IsFalse(File.Exists(marker))
-        Assert.IsNotNull(Registry.LocalMachine.OpenSubKey("Software\Rennetor Security Software\SpySifter"))
+        Assert.IsNotNull(Registry.LocalMachine.OpenSubKey(TestData.ProductKey))
     End Sub
 
 End Class

@@ -8,27 +8,34 @@ Imports ICSharpCode.SharpZipLib.GZip
 ''' </summary>
 Friend Module TestData
 
-    Public Const VersionTag As String = "<version id=""5"" date=""December 01, 2026"">"
+    Private Const VersionTag As String = "<version id=""5"" date=""December 01, 2026"">"
 
-    ''' <summary>Makes an empty install folder under the temp folder and points the program at it.</summary>
-    Public Function MakeInstallDir() As String
+    Public Const ProductKey As String = "Software\Rennetor Security Software\SpySifter"
+
+    ''' <summary>
+    ''' Makes an empty install folder under the temp folder, points the program at it, and writes its
+    ''' definitions: 31 raw bytes, then gzip of revision 5 with the given SpyObject lines.
+    ''' </summary>
+    Public Sub Install(ByVal ParamArray spyLines() As String)
         Dim dir As String = Path.Combine(Path.GetTempPath(), "unit testing")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
         AppSettings.InstallDir = dir
-        Return dir
-    End Function
-
-    ''' <summary>Writes a definitions file: 31 raw bytes, then gzip of the lines.</summary>
-    Public Sub WriteDefinitions(ByVal file As String, ByVal ParamArray lines() As String)
-        Using output As FileStream = IO.File.Create(file)
+        Using output As FileStream = IO.File.Create(dir & "\" & AppSettings.AppSetting20)
             output.Write(New Byte(30) {}, 0, 31)
             Using writer As New StreamWriter(New GZipOutputStream(output))
-                For Each line As String In lines
+                writer.WriteLine(VersionTag)
+                For Each line As String In spyLines
                     writer.WriteLine(line)
                 Next
+                writer.WriteLine("</version>")
             End Using
         End Using
+    End Sub
+
+    ''' <summary>Deletes the product's key: the settings, statistics and registration of a new user.</summary>
+    Public Sub ForgetSettings()
+        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(ProductKey, False)
     End Sub
 
     Public Function SpyLine(ByVal id As Integer, ByVal type As String, ByVal value As String) As String

@@ -5,7 +5,6 @@ Imports Microsoft.Win32
     Dim objDefs As DatabaseLoader
     Dim objScan As ObjectValidator
     Dim spyObj As SpyObject
-    Dim installDir As String
 
     ''' <summary>
     ''' This runs once before any test in the fixture. The install directory is set before the
@@ -14,13 +13,11 @@ Imports Microsoft.Win32
     ''' definitions that the scan job reads.
     ''' </summary>
     <TestFixtureSetUp()> Public Sub InitFixture()
-        installDir = TestData.MakeInstallDir()
-        TestData.WriteDefinitions(installDir & "\" & AppSettings.AppSetting20, TestData.VersionTag, _
+        TestData.Install( _
             TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\scan\present.exe"), _
             TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\scan\absent.exe"), _
             TestData.SpyLine(3, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present"), _
-            TestData.SpyLine(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"), _
-            "</version>")
+            TestData.SpyLine(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"))
         objDefs = New DatabaseLoader()
     End Sub
 
@@ -115,7 +112,7 @@ End Class
     Dim objDefs As DatabaseLoader
 
     <TestFixtureSetUp()> Public Sub Init()
-        TestData.WriteDefinitions(TestData.MakeInstallDir() & "\" & AppSettings.AppSetting20, TestData.VersionTag, "</version>")
+        TestData.Install()
         ProgramStartup.AppTraceSwitch = New TraceSwitch("SpySifter", "tests")
         objDefs = New DatabaseLoader()
     End Sub
