@@ -27,7 +27,12 @@ Friend Class DatabaseLoader
             pList = Process.GetProcesses()
             For Each thisProc In pList
                 procObject = New SpyObject
-                procObject.value = thisProc.ProcessName
+                Try
+                    procObject.value = thisProc.ProcessName
+                Catch exitedEx As Exception
+                    'skip a process that has exited since the list was taken
+                    Continue For
+                End Try
                 procObject.type = AppSettings.AppSetting06
                 ScanQueues.Add(procObject)
             Next

@@ -106,6 +106,25 @@ Imports Microsoft.Win32
         Assert.Greater(CInt(ProgramStartup.MainForm.ucScan.ProcessesScannedLabel.Text), 0, "the running processes are scanned")
     End Sub
 
+    ''' <summary>
+    ''' Processes that end while the running ones are listed are passed over: with short-lived
+    ''' processes coming and going, every scan still finds the present objects.
+    ''' </summary>
+    <Test()> Public Sub TestScanWhileProcessesEnd()
+        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
+        Using churn As Process = Process.Start("sh", "-c ""while :; do sleep 0.01 & sleep 0.001; done""")
+            Try
+                For scan As Integer = 1 To 10
+                    ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
+                    Assert.IsTrue(TestData.PumpUntil(Function() ScanQueues.AllWorkersDone()))
+                    Assert.IsNotNull(ProgramStartup.Detections.GetItem(1), "scan " & scan)
+                Next
+            Finally
+                churn.Kill()
+            End Try
+        End Using
+    End Sub
+
 End Class
 
 <TestFixture()> Public Class DefinitionsTests
