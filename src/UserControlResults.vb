@@ -306,7 +306,7 @@ Public Class UserControlResults
         Dim item, selected As ListViewItem
         selected = DetectedSpywareList.SelectedItems(0)
 
-        For Each item In DetectedSpywareList.Items
+        For Each item In New ArrayList(DetectedSpywareList.Items)
             ' Every row whose name equals the selected row's name is moved to the ignore list.
             If item.Text = selected.Text Then
 

@@ -97,29 +97,44 @@ Imports NUnit.Framework
     End Sub
 
     ''' <summary>
-    ''' A row put on the ignore list leaves the results, is on the list after a restart, shows in
-    ''' the Spyware Ignore List, and comes off it with Remove.
+    ''' A row put on the ignore list leaves the results, and so does every row of a name with 'Add
+    ''' all'; they are on the list after a restart, show in the Spyware Ignore List, and come off it
+    ''' with Remove.
     ''' </summary>
     <Test()> Public Sub TestIgnoreFromResultsAndRemoveFromList()
-        Dim list As ListView = ShowResults(TestData.Spy(7, AppSettings.AppSetting01, Path.Combine(dir, "x.exe")), TestData.Spy(8, AppSettings.AppSetting01, Path.Combine(dir, "y.exe")))
+        Dim group() As SpyObject = {TestData.Spy(9, AppSettings.AppSetting01, "g1"), TestData.Spy(10, AppSettings.AppSetting03, "g2"), TestData.Spy(11, AppSettings.AppSetting04, "g3")}
+        For Each so As SpyObject In group
+            so.item = "Group"
+        Next
+        Dim list As ListView = ShowResults(TestData.Spy(7, AppSettings.AppSetting01, Path.Combine(dir, "x.exe")), TestData.Spy(8, AppSettings.AppSetting01, Path.Combine(dir, "y.exe")), group(0), group(1), group(2))
+        list.SelectedItems.Clear()
         Row(list, Path.Combine(dir, "x.exe")).Selected = True
         ProgramStartup.MainForm.ucResults.AddToIgnoreMenuItem.PerformClick()
 
-        Assert.AreEqual(1, list.Items.Count)
-        Assert.AreEqual(1, ProgramStartup.Detections.Count)
+        Assert.AreEqual(4, list.Items.Count)
+        Assert.AreEqual(4, ProgramStartup.Detections.Count)
         Assert.IsTrue(New Ignore().Exists(TestData.Spy(7, AppSettings.AppSetting01, "")), "the list file holds it")
+
+        list.SelectedItems.Clear()
+        Row(list, "g2").Selected = True
+        Dim menu As ContextMenu = ProgramStartup.MainForm.ucResults.DetectedSpywareMenu
+        GetType(ContextMenu).GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, New Object() {EventArgs.Empty})
+        menu.MenuItems(1).PerformClick()
+        Assert.AreEqual(New Integer() {1, 1}, New Integer() {list.Items.Count, ProgramStartup.Detections.Count}, "every Group row leaves")
+        Assert.AreEqual("1 Spy Object Detected", ProgramStartup.MainForm.ucResults.TitleDetectedLabel.Text)
+        Assert.AreEqual(4, New Ignore().Count(), "the list file holds all four")
 
         Dim panel As UserControlIgnore = ProgramStartup.MainForm.ucIgnoreList
         panel.Init()
-        Assert.AreEqual("Spy7", panel.IgnoreListView.Items(0).Text)
+        Assert.AreEqual(4, panel.IgnoreListView.Items.Count)
         TestData.AnswerMessages()
         TestData.Click(panel.RemoveLabel)
         Assert.AreEqual(New String() {"No Spy Objects Selected"}, TestData.Messages.ToArray())
-        Assert.AreEqual(1, panel.IgnoreListView.Items.Count)
+        Assert.AreEqual(4, panel.IgnoreListView.Items.Count)
         panel.IgnoreListView.Items(0).Checked = True
         TestData.Click(panel.RemoveLabel)
-        Assert.AreEqual(0, panel.IgnoreListView.Items.Count)
-        Assert.AreEqual(0, New Ignore().Count(), "the list file no longer holds it")
+        Assert.AreEqual(3, panel.IgnoreListView.Items.Count)
+        Assert.AreEqual(3, New Ignore().Count(), "the list file no longer holds it")
     End Sub
 
 End Class
