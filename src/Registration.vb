@@ -94,7 +94,7 @@ Friend Module Registration
     End Function
 
     Public Sub SetOSType(ByVal osName As String)
-        WriteValue("OSType", osName)
+        WriteValue("OSType", If(osName, ""))
     End Sub
 
     ' ---- Registration ----

@@ -48,6 +48,26 @@ Imports NUnit.Framework
         Assert.IsNull(Registry.CurrentUser.OpenSubKey(RunKey).GetValue("SpySifter"))
     End Sub
 
+    ''' <summary>
+    ''' A platform other than the stored one is told once and stored, even one without a name, as
+    ''' here; the next start, like a new user's, tells nothing.
+    ''' </summary>
+    <Test()> Public Sub TestPlatformChangeToldOnce()
+        TestData.StopProgram()
+        TestData.AnswerMessages()
+        TestData.StartProgram()
+        Assert.AreEqual(0, TestData.Messages.Count, "a new user")
+        TestData.StopProgram()
+        Registry.LocalMachine.CreateSubKey(TestData.ProductKey).SetValue("OSType", "Windows XP")
+        TestData.StartProgram()
+        Assert.AreEqual(1, TestData.Messages.Count)
+        StringAssert.Contains("Backup & Restore", TestData.Messages(0))
+        Assert.IsTrue(ProgramStartup.MainForm.Visible, "the main window shows")
+        TestData.StopProgram()
+        TestData.StartProgram()
+        Assert.AreEqual(1, TestData.Messages.Count, "the next start")
+    End Sub
+
     ''' <summary>adg, which Main calls when the marker is there, makes the key and deletes the marker.</summary>
     <Test()> Public Sub TestMarkerStartsOnce()
         Dim marker As String = AppSettings.InstallDir & "/" & AppSettings.LiveUpdateMarkerFile
