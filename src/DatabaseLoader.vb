@@ -77,64 +77,64 @@ Friend Class DatabaseLoader
                             so = New SpyObject
                         Case XMLSchema.Id
                             ' Steps onto the element's text node; this relies on
-                            ' WhitespaceHandling.None.
-                            xmlDBReader.Read()
+                            ' WhitespaceHandling.None. An empty element has none, so it stays put.
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.id = xmlDBReader.Value
                             Else
                                 so.id = "n/a"
                             End If
                         Case XMLSchema.Value
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.value = xmlDBReader.Value
                             Else
                                 so.value = "n/a"
                             End If
                         Case XMLSchema.Name
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.item = xmlDBReader.Value
                             Else
                                 so.item = "n/a"
                             End If
                         Case XMLSchema.Source
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.type = xmlDBReader.Value
                             Else
                                 so.type = "n/a"
                             End If
                         Case XMLSchema.Category
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.spy = xmlDBReader.Value
                             Else
                                 so.spy = "n/a"
                             End If
                         Case XMLSchema.Threat
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.threat = xmlDBReader.Value
                             Else
                                 so.threat = "n/a"
                             End If
                         Case XMLSchema.Description
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.desc = xmlDBReader.Value
                             Else
                                 so.desc = "n/a"
                             End If
                         Case XMLSchema.CategoryDescription
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.catdesc = xmlDBReader.Value
                             Else
                                 so.catdesc = "n/a"
                             End If
                         Case XMLSchema.ThreatDescription
-                            xmlDBReader.Read()
+                            If Not xmlDBReader.IsEmptyElement Then xmlDBReader.Read()
                             If Trim(xmlDBReader.Value) <> "" Then
                                 so.threatdesc = xmlDBReader.Value
                             Else
@@ -160,6 +160,7 @@ Friend Class DatabaseLoader
             ' Even a failed load sends the end markers, so the readers exit instead of polling an
             ' empty queue.
             ScanQueues.SignalStop()
+            If dbStream IsNot Nothing Then dbStream.Close()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, "Unable to Complete DB Load")
             Trace.Indent()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, ex.Message)
@@ -173,11 +174,12 @@ Friend Class DatabaseLoader
     ''' "" if there is none. After an exception the function returns Nothing rather than "".
     ''' </summary>
     Public Function GetVersionId() As String
+        Dim sr_db As GZipInputStream = Nothing
         Try
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Retrieving Database Version ID")
 
             'open the database and skip past the header
-            Dim sr_db As New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
             sr_db.Skip(31)
 
             'create a text reader for the database stream
@@ -201,6 +203,7 @@ Friend Class DatabaseLoader
             sr_db.Close()
             Return ""
         Catch ex As Exception
+            If sr_db IsNot Nothing Then sr_db.Close()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, "Unable to get DB Version ID")
             Trace.Indent()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, ex.Message)
@@ -214,11 +217,12 @@ Friend Class DatabaseLoader
     ''' exception.
     ''' </summary>
     Public Function GetVersionDate() As String
+        Dim sr_db As GZipInputStream = Nothing
         Try
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Retrieving Database Version Date")
 
             'open the database and skip past the header
-            Dim sr_db As New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
             sr_db.Skip(31)
 
             'create a text reader for the database stream
@@ -242,6 +246,7 @@ Friend Class DatabaseLoader
             sr_db.Close()
             Return ""
         Catch ex As Exception
+            If sr_db IsNot Nothing Then sr_db.Close()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, "Unable to get DB Version Date")
             Trace.Indent()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, ex.Message)

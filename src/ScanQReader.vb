@@ -18,7 +18,7 @@ Public Class ScanQReader
         While (1)
             'check to see if we should end the load
             If (ScanQueues.StopRequested = True) Then
-                Exit Sub
+                Exit While
             End If
 
             ' Polls every 100 ms while the queue is empty.

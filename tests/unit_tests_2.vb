@@ -10,13 +10,13 @@ Imports Microsoft.Win32
     ''' This runs once before any test in the fixture. The install directory is set before the
     ''' loader is constructed, so construction happens with the test path already in place. The
     ''' single loader is shared by every test. The folder is one that the test makes, with the
-    ''' definitions that the scan job reads.
+    ''' definitions that the scan job reads; one of them ends in an empty element.
     ''' </summary>
     <TestFixtureSetUp()> Public Sub InitFixture()
         TestData.Install( _
             TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\scan\present.exe"), _
             TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\scan\absent.exe"), _
-            TestData.SpyLine(3, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present"), _
+            TestData.SpyLine(3, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present").Replace("<threatdesc>t</threatdesc>", "<threatdesc/>"), _
             TestData.SpyLine(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"))
         objDefs = New DatabaseLoader()
     End Sub
@@ -84,7 +84,7 @@ Imports Microsoft.Win32
 
     ''' <summary>
     ''' The job: Start Scan loads the definitions, the readers find the present objects but the
-    ''' ignored one, and the Scan Results panel opens with them.
+    ''' ignored one, and the Scan Results panel opens with them. Stop Scanning ends a scan.
     ''' </summary>
     <Test()> Public Sub TestScanJob()
         TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
@@ -104,6 +104,11 @@ Imports Microsoft.Win32
         Assert.AreEqual("1", ProgramStartup.MainForm.ucScan.RegistryKeysDetectedLabel.Text)
         Assert.AreEqual("3", ProgramStartup.MainForm.ucScan.FilesScannedLabel.Text, "three files scanned")
         Assert.Greater(CInt(ProgramStartup.MainForm.ucScan.ProcessesScannedLabel.Text), 0, "the running processes are scanned")
+
+        ' Stop Scanning: the readers end and say so, as at the end of a scan.
+        ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
+        TestData.Click(ProgramStartup.MainForm.ucScan.StopScanButton)
+        Assert.IsTrue(TestData.PumpUntil(Function() ScanQueues.AllWorkersDone()), "a stopped scan ends")
     End Sub
 
     ''' <summary>
