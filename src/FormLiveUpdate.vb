@@ -211,7 +211,7 @@ Public Class FormLiveUpdate
 
                 If bytesRead <= 0 Then Exit Do
                 requestStream.Write(buffer, 0, bytesRead)
-                bytesReceived = bytesReceived + 1024
+                bytesReceived = bytesReceived + bytesRead
                 If bytesReceived < DownloadProgress.Maximum Then DownloadProgress.Value = bytesReceived
                 ProgressLabel.Text = "Bytes Downloaded: " & String.Format("{0:###,###}", bytesReceived)
                 Application.DoEvents()

@@ -10,27 +10,27 @@ Module SystemTools
 
 
     Private Structure TokenPrivileges
-        Dim PrivilegeCount As Long
+        Dim PrivilegeCount As Integer
         Dim Identifier As Luid
-        Dim Attributes As Long
+        Dim Attributes As Integer
     End Structure
 
     Private Structure Luid
-        Dim LowPart As Long
-        Dim HighPart As Long
+        Dim LowPart As Integer
+        Dim HighPart As Integer
     End Structure
 
-    Private Declare Function GetVersion Lib "kernel32" () As Long
+    Private Declare Function GetVersion Lib "kernel32" () As Integer
 
-    Private Declare Function GetCurrentProcess Lib "kernel32" () As Long
+    Private Declare Function GetCurrentProcess Lib "kernel32" () As IntPtr
 
-    Private Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As Long, ByVal DesiredAccess As Long, ByVal TokenHandle As Long) As Long
+    Private Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Integer
 
-    Private Declare Function LookupPrivilegeValue Lib "advapi32" Alias "LookupPrivilegeValueA" (ByVal lpSystemName As String, ByVal lpName As String, ByVal lpLuid As Luid) As Long
+    Private Declare Function LookupPrivilegeValue Lib "advapi32" Alias "LookupPrivilegeValueA" (ByVal lpSystemName As String, ByVal lpName As String, ByRef lpLuid As Luid) As Integer
 
-    Private Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As Long, ByVal DisableAllPrivileges As Long, ByVal NewState As TokenPrivileges, ByVal BufferLength As Long, ByVal PreviousState As Object, ByVal ReturnLength As Object) As Long
+    Private Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Integer, ByRef NewState As TokenPrivileges, ByVal BufferLength As Integer, ByVal PreviousState As IntPtr, ByVal ReturnLength As IntPtr) As Integer
 
-    Private Declare Function ExitWindowsEx Lib "user32" (ByVal dwOptions As Long, ByVal dwReserved As Long) As Long
+    Private Declare Function ExitWindowsEx Lib "user32" (ByVal dwOptions As Integer, ByVal dwReserved As Integer) As Integer
 
     Private Const TOKEN_ADJUST_PRIVILEGES As Integer = &H20
 
@@ -50,8 +50,8 @@ Module SystemTools
         Dim Count As Integer
         Dim B As Byte()
         Dim rNumber As Integer
-        ReDim B(31)
-        For Count = 1 To NumberOfBytes
+        ReDim B(NumberOfBytes - 1)
+        For Count = 0 To NumberOfBytes - 1
             rNumber = Rnd.Next(33, 254)
             B(Count) = Convert.ToByte(rNumber)
         Next
@@ -115,8 +115,12 @@ Module SystemTools
 
         Dim s As New FileStream(fileName, FileMode.Open)
         Dim bf As New BinaryFormatter()
-        Dim g As Object = bf.Deserialize(s)
-        s.Close()
+        Dim g As Object
+        Try
+            g = bf.Deserialize(s)
+        Finally
+            s.Close()
+        End Try
         Return g
 
     End Function
@@ -125,8 +129,11 @@ Module SystemTools
 
         Dim S As New FileStream(fileName, FileMode.Create)
         Dim bf As New BinaryFormatter
-        bf.Serialize(S, g)
-        S.Close()
+        Try
+            bf.Serialize(S, g)
+        Finally
+            S.Close()
+        End Try
 
     End Sub
 
@@ -162,25 +169,35 @@ Module SystemTools
 
                 Amount = ZipEntry.Size
 
-                Do While Amount > 0
+                Try
 
-                    fn = Unzipper.Read(buffer, 0, 1024)
+                    Do While Amount > 0
 
-                    entryWriter.Write(buffer, 0, fn)
+                        fn = Unzipper.Read(buffer, 0, 1024)
 
-                    buffer = New Byte(1024) {}
+                        If fn <= 0 Then Exit Do
 
-                    Amount = Amount - fn
+                        entryWriter.Write(buffer, 0, fn)
 
-                Loop
+                        buffer = New Byte(1024) {}
 
-                entryWriter.Close()
+                        Amount = Amount - fn
+
+                    Loop
+
+                Finally
+
+                    entryWriter.Close()
+
+                End Try
 
             End If
 
             ZipEntry = Unzipper.GetNextEntry()
 
         End While
+
+        Unzipper.Close()
 
     End Sub
 
@@ -250,8 +267,8 @@ Module SystemTools
 
     Public Sub ShutdownWindows(ByVal shutDownComputer As Boolean, ByVal restartWindows As Boolean)
 
-        Dim Flags As Long
-        Dim hdlTokenHandle As Long
+        Dim Flags As Integer
+        Dim hdlTokenHandle As IntPtr
         Dim NewState As TokenPrivileges
 
         ' Determine the version of Windows currently running
@@ -260,12 +277,12 @@ Module SystemTools
             LookupPrivilegeValue("", "SeShutdownPrivilege", NewState.Identifier)
             NewState.PrivilegeCount = 1
             NewState.Attributes = SE_PRIVILEGE_ENABLED
-            AdjustTokenPrivileges(hdlTokenHandle, 0, NewState, 0, 0L, 0L)
+            AdjustTokenPrivileges(hdlTokenHandle, 0, NewState, 0, IntPtr.Zero, IntPtr.Zero)
         End If
 
         Flags = EWX_SHUTDOWN
-        If shutDownComputer Then Flags = Flags Or EWX_REBOOT
-        If restartWindows Then Flags = Flags Or EWX_FORCE
+        If shutDownComputer Then Flags = Flags Or EWX_FORCE
+        If restartWindows Then Flags = Flags Or EWX_REBOOT
         ExitWindowsEx(Flags, &HFFFF)
 
     End Sub

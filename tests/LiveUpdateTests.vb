@@ -62,6 +62,7 @@ Imports NUnit.Framework
         ProgramStartup.MainForm.lblUpdates_Click(Nothing, Nothing)
         Assert.AreEqual(New String() {"Updates are Available." & vbCrLf & "Would you like to download them?", "Definitions Updated."}, TestData.Messages.ToArray())
         StringAssert.EndsWith("December 14, 2026 (1240)", ProgramStartup.MainForm.ucSystemSummary.DbVersionValue.Text)
+        Assert.AreNotEqual(0, File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.AppSetting20)(0), "the 31 raw bytes are random from the first")
 
         ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
         Assert.IsTrue(TestData.PumpUntil(Function() ScanQueues.AllWorkersDone() AndAlso ProgramStartup.MainForm.ucResults.DetectedSpywareList.Items.Count > 0))
