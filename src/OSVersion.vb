@@ -34,9 +34,9 @@ Public Class OSVersion
                             Case 0
                                 osNameString = Windows95
                             Case 10
-                                OSVersionCsdBuild = .Version.Revision
+                                OSVersionCsdBuild = .Version.Build
 
-                                If OSVersionCsdBuild.ToString = "2222A" Then
+                                If OSVersionCsdBuild = 2222 Then
 
                                     osNameString = "Windows 98 Second Edition"
                                 Else
@@ -64,6 +64,8 @@ Public Class OSVersion
                                 Else
                                     osNameString = UnknownOS
                                 End If
+                            Case Else
+                                osNameString = UnknownOS
                         End Select
                 End Select
             End With

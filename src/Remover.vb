@@ -27,9 +27,8 @@ Public Class Remover
     End Function
 
     Public Sub Add(ByRef so As SpyObject)
-        ' so.id is the Collection key, so a second object with the same id throws. Every entry
-        ' whose id was empty gets "n/a" and collides this way.
-        objList.Add(so, so.id)
+        ' Added without a key, so objects that share an id, such as several with "n/a", all stay.
+        objList.Add(so)
     End Sub
 
     Public Function Count() As Integer
@@ -174,6 +173,8 @@ Public Class Remover
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Removed Host Object: " & so.item & " @ " & so.value)
         Catch hostsex As Exception
             bStatus = False
+            If sr IsNot Nothing Then sr.Close()
+            If sw IsNot Nothing Then sw.Close()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceError, "Unable to Remove Host Object: " & so.item & " @ " & so.value)
 
             Trace.Indent()
@@ -253,6 +254,6 @@ Public Class Remover
         System.Threading.Thread.Sleep(500)
     End Function
 
-    Private Declare Function MoveFileEx Lib "kernel32" Alias "MoveFileExA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal dwFlags As Long) As Long
+    Private Declare Function MoveFileEx Lib "kernel32" Alias "MoveFileExA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal dwFlags As Integer) As Integer
 
 End Class
