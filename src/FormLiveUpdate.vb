@@ -205,23 +205,26 @@ Public Class FormLiveUpdate
             Application.DoEvents()
 
             Dim requestStream As Stream = File.Create(AppSettings.InstallDir & "\" & AppSettings.LiveUpdateFolder & "\" & pkg)
-            Do
+            Try
+                Do
 
-                bytesRead = responseStream.Read(buffer, 0, 1024)
+                    bytesRead = responseStream.Read(buffer, 0, 1024)
 
-                If bytesRead <= 0 Then Exit Do
-                requestStream.Write(buffer, 0, bytesRead)
-                bytesReceived = bytesReceived + bytesRead
-                If bytesReceived < DownloadProgress.Maximum Then DownloadProgress.Value = bytesReceived
-                ProgressLabel.Text = "Bytes Downloaded: " & String.Format("{0:###,###}", bytesReceived)
+                    If bytesRead <= 0 Then Exit Do
+                    requestStream.Write(buffer, 0, bytesRead)
+                    bytesReceived = bytesReceived + bytesRead
+                    If bytesReceived < DownloadProgress.Maximum Then DownloadProgress.Value = bytesReceived
+                    ProgressLabel.Text = "Bytes Downloaded: " & String.Format("{0:###,###}", bytesReceived)
+                    Application.DoEvents()
+
+                Loop
+
+                ProgressLabel.Text = ""
                 Application.DoEvents()
-
-            Loop
-
-            ProgressLabel.Text = ""
-            Application.DoEvents()
-            responseStream.Close()
-            requestStream.Close()
+            Finally
+                responseStream.Close()
+                requestStream.Close()
+            End Try
         End Sub
 
         Public Function saveDefinitionUpdate(ByVal remoteUpdateFile As String)
