@@ -1,24 +1,24 @@
 Friend Module AppSettings
 
-    Public ReadOnly AppSetting01 As String = "File"
-    Public ReadOnly AppSetting02 As String = "Folder"
-    Public ReadOnly AppSetting03 As String = "Hosts Entry"
-    Public ReadOnly AppSetting04 As String = "Registry Key"
-    Public ReadOnly AppSetting05 As String = "Registry Value"
-    Public ReadOnly AppSetting06 As String = "Process"
-    Public ReadOnly AppSetting07 As String = WindowsFolder("APPDATA", "AppData\Roaming")
-    Public ReadOnly AppSetting08 As String = WindowsFolder("APPDATA", "AppData\Roaming") & "\Microsoft\Windows\Start Menu\Programs\Startup"
-    Public ReadOnly AppSetting09 As String = WindowsFolder("CommonProgramFiles", "Program Files\Common Files")
-    Public ReadOnly AppSetting10 As String = WindowsFolder("USERPROFILE", "") & "\Desktop"
-    Public ReadOnly AppSetting11 As String = WindowsFolder("USERPROFILE", "") & "\Favorites"
-    Public ReadOnly AppSetting12 As String = WindowsFolder("USERPROFILE", "")
-    Public ReadOnly AppSetting13 As String = WindowsFolder("ProgramFiles", "Program Files")
-    Public ReadOnly AppSetting14 As String = If(Environment.GetEnvironmentVariable("TEMP"), IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar))
-    Public ReadOnly AppSetting15 As String = WindowsFolder("USERPROFILE", "") & "\Local Settings\Temporary Internet Files"
-    Public ReadOnly AppSetting16 As String = WindowsFolder("windir", "Windows")
-    Public ReadOnly AppSetting17 As String = WindowsFolder("windir", "Windows") & "\system32"
-    Public ReadOnly AppSetting18 As String = WindowsFolder("windir", "Windows") & "\system32\drivers\etc\hosts"
-    Public ReadOnly AppSetting19 As String = WindowsFolder("windir", "Windows") & "\system32\drivers\etc\lmhosts"
+    Public ReadOnly FileType As String = "File"
+    Public ReadOnly FolderType As String = "Folder"
+    Public ReadOnly HostsEntryType As String = "Hosts Entry"
+    Public ReadOnly RegistryKeyType As String = "Registry Key"
+    Public ReadOnly RegistryValueType As String = "Registry Value"
+    Public ReadOnly ProcessType As String = "Process"
+    Public ReadOnly AppDataDir As String = WindowsFolder("APPDATA", "AppData\Roaming")
+    Public ReadOnly StartupDir As String = WindowsFolder("APPDATA", "AppData\Roaming") & "\Microsoft\Windows\Start Menu\Programs\Startup"
+    Public ReadOnly CommonProgramFilesDir As String = WindowsFolder("CommonProgramFiles", "Program Files\Common Files")
+    Public ReadOnly DesktopDir As String = WindowsFolder("USERPROFILE", "") & "\Desktop"
+    Public ReadOnly FavoritesDir As String = WindowsFolder("USERPROFILE", "") & "\Favorites"
+    Public ReadOnly UserProfileDir As String = WindowsFolder("USERPROFILE", "")
+    Public ReadOnly ProgramFilesDir As String = WindowsFolder("ProgramFiles", "Program Files")
+    Public ReadOnly TempDir As String = If(Environment.GetEnvironmentVariable("TEMP"), IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar))
+    Public ReadOnly TemporaryInternetFilesDir As String = WindowsFolder("USERPROFILE", "") & "\Local Settings\Temporary Internet Files"
+    Public ReadOnly WindowsDir As String = WindowsFolder("windir", "Windows")
+    Public ReadOnly SystemDir As String = WindowsFolder("windir", "Windows") & "\system32"
+    Public ReadOnly HostsFile As String = WindowsFolder("windir", "Windows") & "\system32\drivers\etc\hosts"
+    Public ReadOnly LmHostsFile As String = WindowsFolder("windir", "Windows") & "\system32\drivers\etc\lmhosts"
     ''' <summary>
     ''' Unlike its neighbours this is writable, because Main fills it from the registry. Paths are
     ''' built as InstallDir &amp; "\" &amp; name, so it must not end in a backslash.
@@ -33,34 +33,34 @@ Friend Module AppSettings
     ''' Whether this file exists under InstallDir decides which registration call runs at start.
     ''' </summary>
     Public ReadOnly LiveUpdateMarkerFile As String = "liveupdate.marker"
-    Public ReadOnly AppSetting20 As String = "definitions.dat"
-    Public ReadOnly AppSetting21 As String = "definitions.tmp"
-    Public ReadOnly AppSetting22 As String = "ignore.tmp"
-    Public ReadOnly AppSetting23 As String = "ignore.dat"
+    Public ReadOnly DefinitionsFile As String = "definitions.dat"
+    Public ReadOnly DefinitionsTempFile As String = "definitions.tmp"
+    Public ReadOnly IgnoreTempFile As String = "ignore.tmp"
+    Public ReadOnly IgnoreFile As String = "ignore.dat"
     Public ReadOnly AppSetting24 As String
-    Public ReadOnly AppSetting25 As String = "SpySifterSetup.exe"
-    Public ReadOnly AppSetting26 As String = "http://www.vendor.example/"
-    Public ReadOnly AppSetting27 As String = "http://www.vendor.example/support.asp"
-    Public ReadOnly AppSetting28 As String = "http://www.vendor.example/purchase.asp"
-    Public ReadOnly AppSetting29 As String = "http://www.vendor.example/download.asp"
+    Public ReadOnly SetupFile As String = "SpySifterSetup.exe"
+    Public ReadOnly VendorUrl As String = "http://www.vendor.example/"
+    Public ReadOnly SupportUrl As String = "http://www.vendor.example/support.asp"
+    Public ReadOnly PurchaseUrl As String = "http://www.vendor.example/purchase.asp"
+    Public ReadOnly DownloadUrl As String = "http://www.vendor.example/download.asp"
     Public ReadOnly AppSetting30 As String = "http://www.vendor.example/register.asp"
     Public ReadOnly AppSetting31 As String
-    Public ReadOnly AppSetting32 As String = "http://www.vendor.example/updates/application/"
-    Public ReadOnly AppSetting33 As String = "http://www.vendor.example/updates/definitions/"
+    Public ReadOnly ApplicationUpdateUrl As String = "http://www.vendor.example/updates/application/"
+    Public ReadOnly DefinitionUpdateUrl As String = "http://www.vendor.example/updates/definitions/"
 
-    Public ReadOnly AppSetting34 As Object = "http://www.vendor.example/liveupdate.asp"
+    Public ReadOnly LiveUpdateUrl As Object = "http://www.vendor.example/liveupdate.asp"
     Public ReadOnly AppSetting35 As Object
-    Public ReadOnly AppSetting36 As Object = "task"
+    Public ReadOnly TaskParameter As Object = "task"
 
-    Public ReadOnly AppSetting37 As String = "build"
-    Public ReadOnly AppSetting38 As String = "delete"
-    Public ReadOnly AppSetting39 As String = "definitions"
-    Public ReadOnly AppSetting40 As String = "application"
-    Public ReadOnly AppSetting41 As String = "revision"
+    Public ReadOnly BuildTask As String = "build"
+    Public ReadOnly DeleteTask As String = "delete"
+    Public ReadOnly DefinitionsTask As String = "definitions"
+    Public ReadOnly ApplicationTask As String = "application"
+    Public ReadOnly RevisionParameter As String = "revision"
 
-    Public ReadOnly AppSetting42 As String = "file"
+    Public ReadOnly FileParameter As String = "file"
     Public ReadOnly AppSetting43 As String
-    Public ReadOnly AppSetting44 As Decimal = 1.0D
+    Public ReadOnly ApplicationVersion As Decimal = 1.0D
     ''' <summary>
     ''' Both are writable and are set by Main from the database loader before the main window is
     ''' shown.

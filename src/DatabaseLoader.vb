@@ -23,7 +23,7 @@ Friend Class DatabaseLoader
 
         Try
             ' Running processes are queued before any database entry. Each one is a SpyObject
-            ' whose value is the process name and whose type is AppSetting06.
+            ' whose value is the process name and whose type is ProcessType.
             pList = Process.GetProcesses()
             For Each thisProc In pList
                 procObject = New SpyObject
@@ -33,12 +33,12 @@ Friend Class DatabaseLoader
                     'skip a process that has exited since the list was taken
                     Continue For
                 End Try
-                procObject.type = AppSettings.AppSetting06
+                procObject.type = AppSettings.ProcessType
                 ScanQueues.Add(procObject)
             Next
 
             'open the database and skip past the header
-            dbStream = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            dbStream = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile))
             ' The first 31 decompressed bytes are not parsed as XML. GetVersionId and
             ' GetVersionDate skip the same count, so all three must change together.
             dbStream.Skip(31)
@@ -179,7 +179,7 @@ Friend Class DatabaseLoader
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Retrieving Database Version ID")
 
             'open the database and skip past the header
-            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile))
             sr_db.Skip(31)
 
             'create a text reader for the database stream
@@ -222,7 +222,7 @@ Friend Class DatabaseLoader
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Retrieving Database Version Date")
 
             'open the database and skip past the header
-            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            sr_db = New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile))
             sr_db.Skip(31)
 
             'create a text reader for the database stream

@@ -26,9 +26,9 @@ Public Class FormAbout
     ''' </summary>
     Private Sub FormAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This replaces the designer placeholder "SpySifter". With ProductName "SpySifter" and
-        ' AppSetting44 "1.0", the label reads "SpySifter® v1.0". The label is 360 by 16 pixels, so
+        ' ApplicationVersion "1.0", the label reads "SpySifter® v1.0". The label is 360 by 16 pixels, so
         ' any text past one line at this font is cut off.
-        ProductNameLabel.Text = AppSettings.ProductName & "® v" & AppSettings.AppSetting44
+        ProductNameLabel.Text = AppSettings.ProductName & "® v" & AppSettings.ApplicationVersion
         ' The code label and its caption are created with Visible False, so this text is set but
         ' stays off screen until both are made visible. They sit at y 104, inside the area of the
         ' terms panel, which spans y 96 to 320.

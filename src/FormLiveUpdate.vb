@@ -32,10 +32,10 @@ Public Class FormLiveUpdate
             Dim updateApplication As Boolean = False
             Try
                 ProgramStartup.MainForm.Enabled = False
-                If getCurrentVersion(AppSettings.AppSetting40) > AppSettings.AppSetting44 Then
+                If getCurrentVersion(AppSettings.ApplicationTask) > AppSettings.ApplicationVersion Then
                     updateApplication = True
                 End If
-                If getCurrentVersion(AppSettings.AppSetting39) > AppSettings.DefinitionRevision Then
+                If getCurrentVersion(AppSettings.DefinitionsTask) > AppSettings.DefinitionRevision Then
                     updateDefinition = True
                 End If
 
@@ -57,7 +57,7 @@ Public Class FormLiveUpdate
                             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Starting App Update")
                             updateApp()
                             MsgBox("Update Downloaded." & vbCrLf & "Installation wizard will now start.", , AppSettings.ProductName & " Update")
-                            Dim remoteApplicationUpdateFile As String = AppSettings.InstallDir & "\" & AppSettings.LiveUpdateFolder & "\" & AppSettings.AppSetting25
+                            Dim remoteApplicationUpdateFile As String = AppSettings.InstallDir & "\" & AppSettings.LiveUpdateFolder & "\" & AppSettings.SetupFile
                             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Loading installation wizard")
                             Process.Start(remoteApplicationUpdateFile)
                             End
@@ -98,7 +98,7 @@ Public Class FormLiveUpdate
                     "3. Make sure " & AppSettings.ProductName & _
                     " is not blocked by your personal firewall." & vbCrLf & _
                     "4. If downloading updates continues to fail install the latest version of " & AppSettings.ProductName & "." & vbCrLf & _
-                    "     (Download latest version at: " & AppSettings.AppSetting29 & ")", MsgBoxStyle.Exclamation, AppSettings.ProductName & " Update")
+                    "     (Download latest version at: " & AppSettings.DownloadUrl & ")", MsgBoxStyle.Exclamation, AppSettings.ProductName & " Update")
 
                 ProgramStartup.MainForm.Enabled = True
                 If updateApplication = True Then
@@ -117,7 +117,7 @@ Public Class FormLiveUpdate
 
         Public Sub updateApp()
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Downloading New Application")
-            getPackage(AppSettings.AppSetting32, AppSettings.AppSetting25, "Application Update")
+            getPackage(AppSettings.ApplicationUpdateUrl, AppSettings.SetupFile, "Application Update")
 
         End Sub
 
@@ -125,7 +125,7 @@ Public Class FormLiveUpdate
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Building Remote Definition Update File")
             Dim remoteUpdateFile As String = buildRemoteDefinitionUpdateFile(CStr(AppSettings.DefinitionRevision))
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Downloading New Definitions")
-            getPackage(AppSettings.AppSetting33, remoteUpdateFile, "Definition Updates")
+            getPackage(AppSettings.DefinitionUpdateUrl, remoteUpdateFile, "Definition Updates")
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Updating Local Definitions")
             saveDefinitionUpdate(remoteUpdateFile)
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Cleanup Remote Temp Definitions File")
@@ -141,7 +141,7 @@ Public Class FormLiveUpdate
 
         Public Function buildRemoteDefinitionUpdateFile(ByVal currentDBVersion As String) As String
 
-            Dim requestURI As String = AppSettings.AppSetting34 & "?" & AppSettings.AppSetting36 & "=" & AppSettings.AppSetting37 & "&" & AppSettings.AppSetting41 & "=" & currentDBVersion
+            Dim requestURI As String = AppSettings.LiveUpdateUrl & "?" & AppSettings.TaskParameter & "=" & AppSettings.BuildTask & "&" & AppSettings.RevisionParameter & "=" & currentDBVersion
 
             DownloadProgress.Minimum = 0
             DownloadProgress.Maximum = 100
@@ -161,7 +161,7 @@ Public Class FormLiveUpdate
         End Function
 
         Public Sub deleteRemoteDefinitionUpdateFile(ByVal fileName As String)
-            Dim requestURI As String = AppSettings.AppSetting34 & "?" & AppSettings.AppSetting36 & "=" & AppSettings.AppSetting38 & "&" & AppSettings.AppSetting42 & "=" & fileName
+            Dim requestURI As String = AppSettings.LiveUpdateUrl & "?" & AppSettings.TaskParameter & "=" & AppSettings.DeleteTask & "&" & AppSettings.FileParameter & "=" & fileName
             DownloadingLabel.Text = "Finalizing Update..."
             Me.Show()
             Application.DoEvents()
@@ -176,7 +176,7 @@ Public Class FormLiveUpdate
         Public Function getCurrentVersion(ByVal task As String) As Decimal
 
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Getting Version Information from Server")
-            Dim requestURI As String = AppSettings.AppSetting34 & "?" & AppSettings.AppSetting36 & "=" & task
+            Dim requestURI As String = AppSettings.LiveUpdateUrl & "?" & AppSettings.TaskParameter & "=" & task
             Dim myRequest As WebRequest = WebRequest.Create(requestURI)
             Dim myResponse As WebResponse = myRequest.GetResponse
             Dim responseStream As Stream = myResponse.GetResponseStream
@@ -237,19 +237,19 @@ Public Class FormLiveUpdate
             Application.DoEvents()
 
             'First Delete any old Append Cache
-            If File.Exists(AppSettings.InstallDir & "\" & AppSettings.AppSetting21) Then
-                File.Delete(AppSettings.InstallDir & "\" & AppSettings.AppSetting21)
+            If File.Exists(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile) Then
+                File.Delete(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile)
             End If
 
             ' Create the Append Cache
-            Dim writer As New BinaryWriter(File.OpenWrite(AppSettings.InstallDir & "\" & AppSettings.AppSetting21))
+            Dim writer As New BinaryWriter(File.OpenWrite(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile))
             Dim buffer(31) As Byte
             buffer = SystemTools.RandomBytes(31)
             writer.Write(buffer, 0, 31)
             writer.Close()
 
             ' Create Output Stream and Stream Writer
-            Dim defs As New GZipOutputStream(File.Open(AppSettings.InstallDir & "\" & AppSettings.AppSetting21, System.IO.FileMode.Append))
+            Dim defs As New GZipOutputStream(File.Open(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile, System.IO.FileMode.Append))
             Dim swOut As New StreamWriter(defs)
 
             'Create the Input Stream and Stream Reader
@@ -273,7 +273,7 @@ Public Class FormLiveUpdate
             End While
             sr.Close()
 
-            Dim cacheFile As New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.AppSetting20))
+            Dim cacheFile As New GZipInputStream(File.OpenRead(AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile))
             cacheFile.Skip(31)
             Dim srCache As New StreamReader(cacheFile)
 
@@ -288,8 +288,8 @@ Public Class FormLiveUpdate
             swOut.Close()
             srCache.Close()
 
-            File.Delete(AppSettings.InstallDir & "\" & AppSettings.AppSetting20)
-            File.Move(AppSettings.InstallDir & "\" & AppSettings.AppSetting21, AppSettings.InstallDir & "\" & AppSettings.AppSetting20)
+            File.Delete(AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile)
+            File.Move(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile, AppSettings.InstallDir & "\" & AppSettings.DefinitionsFile)
 
             DownloadProgress.Value = 100
             Application.DoEvents()

@@ -214,7 +214,7 @@ Public Class FormMain
     End Sub
 
     Private Sub mnuItmOnlineSupport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineSupportMenu.Click
-        Process.Start(AppSettings.AppSetting27)
+        Process.Start(AppSettings.SupportUrl)
     End Sub
 
     Private Sub mnuItmAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenu.Click

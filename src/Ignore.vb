@@ -51,19 +51,19 @@ Public Class Ignore
         Dim by(3) As Byte
 
         If File.Exists(InstallDir & "\" & _
-                       AppSetting22) Then File.Delete(InstallDir & "\" & AppSetting22)
+                       IgnoreTempFile) Then File.Delete(InstallDir & "\" & IgnoreTempFile)
 
         fsFrom = New BinaryReader(File.OpenRead(InstallDir & "\" & _
-                                                AppSetting20))
+                                                DefinitionsFile))
         fsTo = New BinaryWriter(File.OpenWrite(InstallDir & "\" & _
-                                               AppSetting22))
+                                               IgnoreTempFile))
         fsFrom.Read(by, 0, 3)
 
         fsTo.Write(by, 0, 3)
         fsFrom.Close()
         fsTo.Close()
         fs = New GZipOutputStream(File.Open(InstallDir & "\" & _
-                                            AppSetting22, FileMode.Append))
+                                            IgnoreTempFile, FileMode.Append))
         Dim so As SpyObject
         Dim sw As StreamWriter
         sw = New StreamWriter(fs)
@@ -111,22 +111,22 @@ Public Class Ignore
         sw.Close()
 
         If File.Exists(InstallDir & "\" & _
-                       AppSetting23) Then File.Delete(InstallDir & "\" & _
-                                                    AppSetting23)
-        File.Move(InstallDir & "\" & AppSetting22, InstallDir & "\" & _
-                  AppSetting23)
+                       IgnoreFile) Then File.Delete(InstallDir & "\" & _
+                                                    IgnoreFile)
+        File.Move(InstallDir & "\" & IgnoreTempFile, InstallDir & "\" & _
+                  IgnoreFile)
 
     End Sub
 
     Private Sub populateIgnore()
         If File.Exists(InstallDir & "\" & _
-                       AppSetting23) Then
+                       IgnoreFile) Then
             Dim so As SpyObject
             'lets deserialize the file
             'does SpyObject file exist?
             Dim fs As GZipInputStream
             fs = New GZipInputStream(File.OpenRead(InstallDir & "\" & _
-                                                   AppSetting23))
+                                                   IgnoreFile))
             fs.Skip(3)
             Dim sr As StreamReader
             sr = New StreamReader(fs)

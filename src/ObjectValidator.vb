@@ -35,20 +35,20 @@ Class ObjectValidator
     Private Function isPresent(ByRef so As SpyObject) As Boolean
         Try
             Select Case so.type
-                Case AppSetting01
+                Case FileType
                     so.value = SystemTools.ExpandPathVariables(so.value)
                     Return IO.File.Exists(so.value)
-                Case AppSetting02
+                Case FolderType
                     so.value = SystemTools.ExpandPathVariables(so.value)
                     Return IO.Directory.Exists(so.value)
-                Case AppSetting03
-                    Return hostsHold(AppSetting18, so.value) OrElse hostsHold(AppSetting19, so.value)
-                Case AppSetting04
+                Case HostsEntryType
+                    Return hostsHold(HostsFile, so.value) OrElse hostsHold(LmHostsFile, so.value)
+                Case RegistryKeyType
                     Return keyExists(so.value)
-                Case AppSetting05
+                Case RegistryValueType
                     Dim split As Integer = so.value.LastIndexOf("\")
                     Return Registry.GetValue(so.value.Substring(0, split), so.value.Substring(split + 1), Nothing) IsNot Nothing
-                Case AppSetting06
+                Case ProcessType
                     Return Process.GetProcessesByName(so.value).Length > 0
             End Select
         Catch ex As Exception

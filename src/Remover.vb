@@ -47,13 +47,13 @@ Public Class Remover
             form.RemovingLabel.Text = "Removing: " & so.item
             Application.DoEvents()
             Select Case so.type
-                Case AppSettings.AppSetting01
+                Case AppSettings.FileType
                     RemoveFile(so)
-                Case AppSettings.AppSetting02
+                Case AppSettings.FolderType
                     RemoveDirectory(so)
-                Case AppSettings.AppSetting03
+                Case AppSettings.HostsEntryType
                     RemoveHost(so)
-                Case AppSettings.AppSetting04
+                Case AppSettings.RegistryKeyType
                     RemoveRegKey(so)
             End Select
             form.RemoveProgressBar.Value += 1
@@ -135,10 +135,10 @@ Public Class Remover
             lineout = ""
 
             'check for lmhosts'
-            If File.Exists(AppSettings.AppSetting19) Then
-                hostsfile = AppSettings.AppSetting19
-            ElseIf File.Exists(AppSettings.AppSetting18) Then
-                hostsfile = AppSettings.AppSetting18
+            If File.Exists(AppSettings.LmHostsFile) Then
+                hostsfile = AppSettings.LmHostsFile
+            ElseIf File.Exists(AppSettings.HostsFile) Then
+                hostsfile = AppSettings.HostsFile
             Else
                 'hosts/lmhosts file not found...
                 Exit Sub

@@ -29,11 +29,11 @@ Module ScanQueues
     ''' </summary>
     Public Sub Add(ByVal so As SpyObject)
         Select Case so.type
-            Case AppSettings.AppSetting04, AppSettings.AppSetting05
+            Case AppSettings.RegistryKeyType, AppSettings.RegistryValueType
                 qList(0).Enqueue(so)
-            Case AppSettings.AppSetting01, AppSettings.AppSetting02, AppSettings.AppSetting06
+            Case AppSettings.FileType, AppSettings.FolderType, AppSettings.ProcessType
                 qList(1).Enqueue(so)
-            Case AppSettings.AppSetting03
+            Case AppSettings.HostsEntryType
                 qList(2).Enqueue(so)
         End Select
     End Sub

@@ -62,47 +62,47 @@ Module SystemTools
     Public Function ExpandPathVariables(ByVal Path As String) As String
 
         If Path.IndexOf("%appdata%") <> -1 Then
-            Return Path.Replace("%appdata%", AppSettings.AppSetting07)
+            Return Path.Replace("%appdata%", AppSettings.AppDataDir)
         ElseIf Path.IndexOf("%autostart%") <> -1 Then
-            Return Path.Replace("%autostart%", AppSettings.AppSetting08)
+            Return Path.Replace("%autostart%", AppSettings.StartupDir)
         ElseIf Path.IndexOf("%commonprogramfiles%") <> -1 Then
-            Return Path.Replace("%commonprogramfiles%", AppSettings.AppSetting09)
+            Return Path.Replace("%commonprogramfiles%", AppSettings.CommonProgramFilesDir)
         ElseIf Path.IndexOf("%desktop%") <> -1 Then
-            Return Path.Replace("%desktop%", AppSettings.AppSetting10)
+            Return Path.Replace("%desktop%", AppSettings.DesktopDir)
         ElseIf Path.IndexOf("%favorites%") <> -1 Then
-            Return Path.Replace("%favorites%", AppSettings.AppSetting11)
+            Return Path.Replace("%favorites%", AppSettings.FavoritesDir)
         ElseIf Path.IndexOf("%profile%") <> -1 Then
-            Return Path.Replace("%profile%", AppSettings.AppSetting12)
+            Return Path.Replace("%profile%", AppSettings.UserProfileDir)
         ElseIf Path.IndexOf("%programfiles%") <> -1 Then
-            Return Path.Replace("%programfiles%", AppSettings.AppSetting13)
+            Return Path.Replace("%programfiles%", AppSettings.ProgramFilesDir)
         ElseIf Path.IndexOf("%programfilesdir%") <> -1 Then
-            Return Path.Replace("%programfilesdir%", AppSettings.AppSetting13)
+            Return Path.Replace("%programfilesdir%", AppSettings.ProgramFilesDir)
         ElseIf Path.IndexOf("%startmenu%") <> -1 Then
-            Return Path.Replace("%startmenu%", AppSettings.AppSetting08)
+            Return Path.Replace("%startmenu%", AppSettings.StartupDir)
         ElseIf Path.IndexOf("%startup%") <> -1 Then
-            Return Path.Replace("%startup%", AppSettings.AppSetting08)
+            Return Path.Replace("%startup%", AppSettings.StartupDir)
         ElseIf Path.IndexOf("%startupprograms%") <> -1 Then
-            Return Path.Replace("%startupprograms%", AppSettings.AppSetting08)
+            Return Path.Replace("%startupprograms%", AppSettings.StartupDir)
         ElseIf Path.IndexOf("%temp%") <> -1 Then
-            Return Path.Replace("%temp%", AppSettings.AppSetting14)
+            Return Path.Replace("%temp%", AppSettings.TempDir)
         ElseIf Path.IndexOf("%temporary internet files%") <> -1 Then
-            Return Path.Replace("%temporary internet files%", AppSettings.AppSetting15)
+            Return Path.Replace("%temporary internet files%", AppSettings.TemporaryInternetFilesDir)
         ElseIf Path.IndexOf("%userprofile%") <> -1 Then
-            Return Path.Replace("%userprofile%", AppSettings.AppSetting12)
+            Return Path.Replace("%userprofile%", AppSettings.UserProfileDir)
         ElseIf Path.IndexOf("%windir%") <> -1 Then
-            Return Path.Replace("%windir%", AppSettings.AppSetting16)
+            Return Path.Replace("%windir%", AppSettings.WindowsDir)
         ElseIf Path.IndexOf("%windows%") <> -1 Then
-            Return Path.Replace("%windows%", AppSettings.AppSetting16)
+            Return Path.Replace("%windows%", AppSettings.WindowsDir)
         ElseIf Path.IndexOf("<common program files directory>") <> -1 Then
-            Return Path.Replace("<common program files directory>", AppSettings.AppSetting09)
+            Return Path.Replace("<common program files directory>", AppSettings.CommonProgramFilesDir)
         ElseIf Path.IndexOf("<program files directory>") <> -1 Then
-            Return Path.Replace("<program files directory>", AppSettings.AppSetting13)
+            Return Path.Replace("<program files directory>", AppSettings.ProgramFilesDir)
         ElseIf Path.IndexOf("<windows directory>") <> -1 Then
-            Return Path.Replace("<windows directory>", AppSettings.AppSetting16)
+            Return Path.Replace("<windows directory>", AppSettings.WindowsDir)
         ElseIf Path.IndexOf("<windows system directory>") <> -1 Then
-            Return Path.Replace("<windows system directory>", AppSettings.AppSetting17)
+            Return Path.Replace("<windows system directory>", AppSettings.SystemDir)
         ElseIf Path.IndexOf("%system%") <> -1 Then
-            Return Path.Replace("%system%", AppSettings.AppSetting17)
+            Return Path.Replace("%system%", AppSettings.SystemDir)
         ElseIf Path.IndexOf(":") = -1 Then
             Return Environment.GetEnvironmentVariable("SystemDrive") & "\" & Path
         Else

@@ -12,7 +12,7 @@ Public Class UserControlRegistration
 
     Private Sub RegisterOnlineLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles RegisterOnlineLink.LinkClicked
         ' Opens the configured setting, not the link's displayed text.
-        System.Diagnostics.Process.Start(AppSettings.AppSetting28)
+        System.Diagnostics.Process.Start(AppSettings.PurchaseUrl)
     End Sub
 
     Private Sub RegisterButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegisterButton.Click

@@ -86,9 +86,9 @@ Public Class UserControlScan
     ''' </summary>
     Private Function figureFor(ByVal type As String, ByVal memory As Label, ByVal fileSystem As Label, ByVal registry As Label) As Label
         Select Case type
-            Case AppSettings.AppSetting06
+            Case AppSettings.ProcessType
                 Return memory
-            Case AppSettings.AppSetting04, AppSettings.AppSetting05
+            Case AppSettings.RegistryKeyType, AppSettings.RegistryValueType
                 Return registry
             Case Else
                 Return fileSystem

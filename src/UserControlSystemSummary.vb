@@ -77,7 +77,7 @@ Partial Public Class UserControlSystemSummary
                 LastResultRemovedValue.Text = String.Format("{0:###,###} items removed", CInt(Registration.GetResultDeleted()))
             End If
 
-            AppVersionValue.Text = CStr(AppSettings.AppSetting44)
+            AppVersionValue.Text = CStr(AppSettings.ApplicationVersion)
             ' + binds tighter than &, so the revision plus 1234 is computed before joining;
             ' revision 5 shows as "(1239)".
             DbVersionValue.Text = AppSettings.LastUpdateStamp & " (" & AppSettings.DefinitionRevision + 1234 & ")"
@@ -96,7 +96,7 @@ Partial Public Class UserControlSystemSummary
     End Sub
 
     Private Sub CorpLogoPictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CorpLogoPictureBox.Click
-        System.Diagnostics.Process.Start(AppSettings.AppSetting26)
+        System.Diagnostics.Process.Start(AppSettings.VendorUrl)
     End Sub
 
     Private Sub displayCalulatedLabel() 'Figures out total removed and displays it in a label

@@ -39,11 +39,11 @@ Imports NUnit.Framework
 
     ''' <summary>The client has revision 5 with one object; the server has 1.0 and revision 6.</summary>
     <SetUp()> Public Sub StartEach()
-        TestData.Install(TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\update\old.exe"))
+        TestData.Install(TestData.SpyLine(1, AppSettings.FileType, "%temp%\update\old.exe"))
         File.WriteAllText(Path.Combine(serverData, "application.txt"), "1.0")
-        newSpy = TestData.MakeFile(Path.Combine(AppSettings.AppSetting14, "update", "new.exe"))
+        newSpy = TestData.MakeFile(Path.Combine(AppSettings.TempDir, "update", "new.exe"))
         File.WriteAllLines(Path.Combine(serverData, "revisions", "6.xml"), New String() {"<version id=""6"" date=""December 14, 2026"">", _
-            TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\update\new.exe"), "</version>"})
+            TestData.SpyLine(2, AppSettings.FileType, "%temp%\update\new.exe"), "</version>"})
         TestData.ForgetSettings()
         AppSettings.DefinitionRevision = 5
         TestData.StartProgram()
@@ -62,7 +62,7 @@ Imports NUnit.Framework
         ProgramStartup.MainForm.lblUpdates_Click(Nothing, Nothing)
         Assert.AreEqual(New String() {"Updates are Available." & vbCrLf & "Would you like to download them?", "Definitions Updated."}, TestData.Messages.ToArray())
         StringAssert.EndsWith("December 14, 2026 (1240)", ProgramStartup.MainForm.ucSystemSummary.DbVersionValue.Text)
-        Assert.AreNotEqual(0, File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.AppSetting20)(0), "the 31 raw bytes are random from the first")
+        Assert.AreNotEqual(0, File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.DefinitionsFile)(0), "the 31 raw bytes are random from the first")
 
         ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
         Assert.IsTrue(TestData.PumpUntil(Function() ScanQueues.AllWorkersDone() AndAlso ProgramStartup.MainForm.ucResults.DetectedSpywareList.Items.Count > 0))
@@ -82,11 +82,11 @@ Imports NUnit.Framework
     ''' </summary>
     <Test()> Public Sub TestNoLeavesDefinitions()
         File.WriteAllText(Path.Combine(serverData, "application.txt"), "1.1")
-        Dim before As Byte() = File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.AppSetting20)
+        Dim before As Byte() = File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.DefinitionsFile)
         TestData.AnswerMessages("No")
         ProgramStartup.MainForm.lblUpdates_Click(Nothing, Nothing)
         Assert.AreEqual(1, TestData.Messages.Count)
-        Assert.AreEqual(before, File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.AppSetting20))
+        Assert.AreEqual(before, File.ReadAllBytes(AppSettings.InstallDir & "/" & AppSettings.DefinitionsFile))
         Assert.AreEqual(5, AppSettings.DefinitionRevision)
         Assert.IsFalse(Directory.Exists(AppSettings.InstallDir & "/" & AppSettings.LiveUpdateFolder), "nothing downloaded")
         Assert.IsTrue(ProgramStartup.MainForm.Enabled)

@@ -12,7 +12,7 @@ Imports NUnit.Framework
     <SetUp()> Public Sub StartEach()
         TestData.Install()
         TestData.ForgetSettings()
-        dir = Path.Combine(AppSettings.AppSetting14, "removal")
+        dir = Path.Combine(AppSettings.TempDir, "removal")
         TestData.StartProgram()
     End Sub
 
@@ -43,8 +43,8 @@ Imports NUnit.Framework
         Dim b As String = TestData.MakeFile(Path.Combine(dir, "b.exe"))
         Dim kept As String = TestData.MakeFile(Path.Combine(dir, "kept.exe"))
         Registry.CurrentUser.CreateSubKey("Software\RemovalTests\Key").Close()
-        Dim list As ListView = ShowResults(TestData.Spy(1, AppSettings.AppSetting01, a), TestData.Spy(2, AppSettings.AppSetting01, b), _
-            TestData.Spy(3, AppSettings.AppSetting01, kept), TestData.Spy(4, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\RemovalTests\Key"))
+        Dim list As ListView = ShowResults(TestData.Spy(1, AppSettings.FileType, a), TestData.Spy(2, AppSettings.FileType, b), _
+            TestData.Spy(3, AppSettings.FileType, kept), TestData.Spy(4, AppSettings.RegistryKeyType, "HKEY_CURRENT_USER\Software\RemovalTests\Key"))
         Assert.AreEqual(4, list.CheckedItems.Count, "every row starts checked")
         Row(list, kept).Checked = False
 
@@ -60,7 +60,7 @@ Imports NUnit.Framework
         End With
 
         ' A second scan and removal add to the totals, which the System Summary shows.
-        ShowResults(TestData.Spy(3, AppSettings.AppSetting01, kept))
+        ShowResults(TestData.Spy(3, AppSettings.FileType, kept))
         TestData.Click(ProgramStartup.MainForm.ucResults.RemoveSpywareButton)
         ProgramStartup.MainForm.lblSummary_Click(Nothing, Nothing)
         With ProgramStartup.MainForm.ucSystemSummary
@@ -82,11 +82,11 @@ Imports NUnit.Framework
 
     ''' <summary>A hosts entry is commented out; a registry value has no removal method and stays.</summary>
     <Test()> Public Sub TestRemoveHostAndUnremovableValue()
-        Dim hosts As String = AppSettings.AppSetting18.Replace("\", "/")
+        Dim hosts As String = AppSettings.HostsFile.Replace("\", "/")
         TestData.MakeFile(hosts)
         File.WriteAllLines(hosts, New String() {"127.0.0.1 spy.example", "127.0.0.1 other.example"})
         Registry.CurrentUser.CreateSubKey("Software\RemovalTests").SetValue("Run", "spy.exe")
-        ShowResults(TestData.Spy(1, AppSettings.AppSetting03, "spy.example"), TestData.Spy(2, AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\RemovalTests\Run"))
+        ShowResults(TestData.Spy(1, AppSettings.HostsEntryType, "spy.example"), TestData.Spy(2, AppSettings.RegistryValueType, "HKEY_CURRENT_USER\Software\RemovalTests\Run"))
 
         TestData.Click(ProgramStartup.MainForm.ucResults.RemoveSpywareButton)
 
@@ -102,18 +102,18 @@ Imports NUnit.Framework
     ''' with Remove.
     ''' </summary>
     <Test()> Public Sub TestIgnoreFromResultsAndRemoveFromList()
-        Dim group() As SpyObject = {TestData.Spy(9, AppSettings.AppSetting01, "g1"), TestData.Spy(10, AppSettings.AppSetting03, "g2"), TestData.Spy(11, AppSettings.AppSetting04, "g3")}
+        Dim group() As SpyObject = {TestData.Spy(9, AppSettings.FileType, "g1"), TestData.Spy(10, AppSettings.HostsEntryType, "g2"), TestData.Spy(11, AppSettings.RegistryKeyType, "g3")}
         For Each so As SpyObject In group
             so.item = "Group"
         Next
-        Dim list As ListView = ShowResults(TestData.Spy(7, AppSettings.AppSetting01, Path.Combine(dir, "x.exe")), TestData.Spy(8, AppSettings.AppSetting01, Path.Combine(dir, "y.exe")), group(0), group(1), group(2))
+        Dim list As ListView = ShowResults(TestData.Spy(7, AppSettings.FileType, Path.Combine(dir, "x.exe")), TestData.Spy(8, AppSettings.FileType, Path.Combine(dir, "y.exe")), group(0), group(1), group(2))
         list.SelectedItems.Clear()
         Row(list, Path.Combine(dir, "x.exe")).Selected = True
         ProgramStartup.MainForm.ucResults.AddToIgnoreMenuItem.PerformClick()
 
         Assert.AreEqual(4, list.Items.Count)
         Assert.AreEqual(4, ProgramStartup.Detections.Count)
-        Assert.IsTrue(New Ignore().Exists(TestData.Spy(7, AppSettings.AppSetting01, "")), "the list file holds it")
+        Assert.IsTrue(New Ignore().Exists(TestData.Spy(7, AppSettings.FileType, "")), "the list file holds it")
 
         list.SelectedItems.Clear()
         Row(list, "g2").Selected = True

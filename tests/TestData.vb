@@ -21,7 +21,7 @@ Friend Module TestData
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
         AppSettings.InstallDir = dir
-        Using output As FileStream = IO.File.Create(dir & "\" & AppSettings.AppSetting20)
+        Using output As FileStream = IO.File.Create(dir & "\" & AppSettings.DefinitionsFile)
             output.Write(New Byte(30) {}, 0, 31)
             Using writer As New StreamWriter(New GZipOutputStream(output))
                 writer.WriteLine(VersionTag)

@@ -14,10 +14,10 @@ Imports Microsoft.Win32
     ''' </summary>
     <TestFixtureSetUp()> Public Sub InitFixture()
         TestData.Install( _
-            TestData.SpyLine(1, AppSettings.AppSetting01, "%temp%\scan\present.exe"), _
-            TestData.SpyLine(2, AppSettings.AppSetting01, "%temp%\scan\absent.exe"), _
-            TestData.SpyLine(3, AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present").Replace("<threatdesc>t</threatdesc>", "<threatdesc/>"), _
-            TestData.SpyLine(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"))
+            TestData.SpyLine(1, AppSettings.FileType, "%temp%\scan\present.exe"), _
+            TestData.SpyLine(2, AppSettings.FileType, "%temp%\scan\absent.exe"), _
+            TestData.SpyLine(3, AppSettings.RegistryKeyType, "HKEY_CURRENT_USER\Software\ScanTests\Present").Replace("<threatdesc>t</threatdesc>", "<threatdesc/>"), _
+            TestData.SpyLine(4, AppSettings.FileType, "%temp%\scan\ignored.exe"))
         objDefs = New DatabaseLoader()
     End Sub
 
@@ -44,38 +44,38 @@ Imports Microsoft.Win32
     End Function
 
     <Test()> Public Sub TestScanFile()
-        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
-        Assert.IsTrue(Detects(AppSettings.AppSetting01, "%temp%\scan\present.exe"))
-        Assert.AreEqual(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"), spyObj.value.Replace("\", "/"), "the path is expanded for removal")
-        Assert.IsFalse(Detects(AppSettings.AppSetting01, "%temp%\scan\absent.exe"))
+        TestData.MakeFile(IO.Path.Combine(AppSettings.TempDir, "scan", "present.exe"))
+        Assert.IsTrue(Detects(AppSettings.FileType, "%temp%\scan\present.exe"))
+        Assert.AreEqual(IO.Path.Combine(AppSettings.TempDir, "scan", "present.exe"), spyObj.value.Replace("\", "/"), "the path is expanded for removal")
+        Assert.IsFalse(Detects(AppSettings.FileType, "%temp%\scan\absent.exe"))
     End Sub
     <Test()> Public Sub TestScanDir()
-        IO.Directory.CreateDirectory(IO.Path.Combine(AppSettings.AppSetting14, "scan", "PresentFolder"))
-        Assert.IsTrue(Detects(AppSettings.AppSetting02, "%temp%\scan\PresentFolder"))
-        Assert.IsFalse(Detects(AppSettings.AppSetting02, "%temp%\scan\AbsentFolder"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(AppSettings.TempDir, "scan", "PresentFolder"))
+        Assert.IsTrue(Detects(AppSettings.FolderType, "%temp%\scan\PresentFolder"))
+        Assert.IsFalse(Detects(AppSettings.FolderType, "%temp%\scan\AbsentFolder"))
     End Sub
     <Test()> Public Sub TestScanHost()
-        TestData.MakeFile(AppSettings.AppSetting18.Replace("\", "/"))
-        IO.File.WriteAllLines(AppSettings.AppSetting18.Replace("\", "/"), New String() {"127.0.0.1 present.example", "# 127.0.0.1 commented.example"})
-        Assert.IsTrue(Detects(AppSettings.AppSetting03, "present.example"))
-        Assert.IsFalse(Detects(AppSettings.AppSetting03, "commented.example"), "a commented-out line")
-        Assert.IsFalse(Detects(AppSettings.AppSetting03, "absent.example"))
+        TestData.MakeFile(AppSettings.HostsFile.Replace("\", "/"))
+        IO.File.WriteAllLines(AppSettings.HostsFile.Replace("\", "/"), New String() {"127.0.0.1 present.example", "# 127.0.0.1 commented.example"})
+        Assert.IsTrue(Detects(AppSettings.HostsEntryType, "present.example"))
+        Assert.IsFalse(Detects(AppSettings.HostsEntryType, "commented.example"), "a commented-out line")
+        Assert.IsFalse(Detects(AppSettings.HostsEntryType, "absent.example"))
     End Sub
     <Test()> Public Sub TestScanRegKey()
         Registry.CurrentUser.CreateSubKey("Software\ScanTests\Present").Close()
-        Assert.IsTrue(Detects(AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
-        Assert.IsFalse(Detects(AppSettings.AppSetting04, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
+        Assert.IsTrue(Detects(AppSettings.RegistryKeyType, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
+        Assert.IsFalse(Detects(AppSettings.RegistryKeyType, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
     End Sub
     <Test()> Public Sub TestScanRegValue()
         Registry.CurrentUser.CreateSubKey("Software\ScanTests").SetValue("Present", "spy.exe")
-        Assert.IsTrue(Detects(AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
-        Assert.IsFalse(Detects(AppSettings.AppSetting05, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
+        Assert.IsTrue(Detects(AppSettings.RegistryValueType, "HKEY_CURRENT_USER\Software\ScanTests\Present"))
+        Assert.IsFalse(Detects(AppSettings.RegistryValueType, "HKEY_CURRENT_USER\Software\ScanTests\Absent"))
     End Sub
 
     <Test()> Public Sub TestScanProcess()
         Dim running As String = Process.GetCurrentProcess().ProcessName
-        Assert.IsTrue(Detects(AppSettings.AppSetting06, running))
-        Assert.IsFalse(Detects(AppSettings.AppSetting06, "no-such-process"))
+        Assert.IsTrue(Detects(AppSettings.ProcessType, running))
+        Assert.IsFalse(Detects(AppSettings.ProcessType, "no-such-process"))
         spyObj.value = running
         spyObj.id = Nothing
         objScan.insertDisplay(spyObj)
@@ -87,10 +87,10 @@ Imports Microsoft.Win32
     ''' ignored one, and the Scan Results panel opens with them. Stop Scanning ends a scan.
     ''' </summary>
     <Test()> Public Sub TestScanJob()
-        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
-        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "ignored.exe"))
+        TestData.MakeFile(IO.Path.Combine(AppSettings.TempDir, "scan", "present.exe"))
+        TestData.MakeFile(IO.Path.Combine(AppSettings.TempDir, "scan", "ignored.exe"))
         Registry.CurrentUser.CreateSubKey("Software\ScanTests\Present").Close()
-        ProgramStartup.MainForm.ignoreList.Add(TestData.Spy(4, AppSettings.AppSetting01, "%temp%\scan\ignored.exe"))
+        ProgramStartup.MainForm.ignoreList.Add(TestData.Spy(4, AppSettings.FileType, "%temp%\scan\ignored.exe"))
 
         ProgramStartup.MainForm.lblScan_Click(Nothing, Nothing)
         Dim results As ListView = ProgramStartup.MainForm.ucResults.DetectedSpywareList
@@ -116,7 +116,7 @@ Imports Microsoft.Win32
     ''' processes coming and going, every scan still finds the present objects.
     ''' </summary>
     <Test()> Public Sub TestScanWhileProcessesEnd()
-        TestData.MakeFile(IO.Path.Combine(AppSettings.AppSetting14, "scan", "present.exe"))
+        TestData.MakeFile(IO.Path.Combine(AppSettings.TempDir, "scan", "present.exe"))
         Using churn As Process = Process.Start("sh", "-c ""while :; do sleep 0.01 & sleep 0.001; done""")
             Try
                 For scan As Integer = 1 To 10
