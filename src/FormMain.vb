@@ -1,7 +1,4 @@
-Imports SpySifter.Constants
-Imports SpySifter.XmlUtilities
 Imports Microsoft.Win32
-Imports TaskScheduler
 
 Public Class FormMain
 
