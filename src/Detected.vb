@@ -30,10 +30,10 @@ Public Class Detected
 
     Public Sub recordStats()
         If mf Then
-            Registration.scanned(Count)
-            Registration.week(Count)
-            Registration.day(0)
-            Registration.lastscan(Now.ToString("MMMM dd, yyyy") & " " & _
+            Registration.setDetected(Count)
+            Registration.setDetectedTotal(Count)
+            Registration.setRemoved(0)
+            Registration.setLastScan(Now.ToString("MMMM dd, yyyy") & " " & _
                           Now.ToString("a\t hh:mm tt"))
 
             mf = False

@@ -86,14 +86,14 @@ Public Class FormMain
 		Dim OSVer As New OSVersion()
 		OSVersion.CheckOS()
 
-		If Registration.AppUpdate() = True Then
+		If Registration.getLoadUpdate() = True Then
 			' On startup this calls InitOnAppStart instead of the Init used by the Updates label.
 			ucUpdates.InitOnAppStart()
 			Call SetTitleText(UpdatesLabel)
 			ucUpdates.BringToFront()
 		End If
 		' Checked after the update check, so when both are set the scan panel ends up in front.
-		If Registration.AppScan() = True Then
+		If Registration.getLoadScan() = True Then
 			lblScan_Click(sender, e)
 		End If
 

@@ -73,10 +73,6 @@ Friend Module Registration
         WriteValue("LoadUpdate", enabled.ToString())
     End Sub
 
-    Public Function AppUpdate() As Boolean
-        Return getLoadUpdate()
-    End Function
-
     Public Function getLoadScan() As Boolean
         Return ReadFlag("LoadScan")
     End Function
@@ -84,10 +80,6 @@ Friend Module Registration
     Public Sub setLoadScan(ByVal enabled As Boolean)
         WriteValue("LoadScan", enabled.ToString())
     End Sub
-
-    Public Function AppScan() As Boolean
-        Return getLoadScan()
-    End Function
 
     Public Function GetOSType() As String
         Return CStr(ReadValue("OSType", ""))
@@ -126,22 +118,18 @@ Friend Module Registration
     ' ---- Statistics ----
 
     ''' <summary>Sets the last run's detected count.</summary>
-    Public Sub scanned(ByVal count As Integer)
+    Public Sub setDetected(ByVal count As Integer)
         WriteValue("LastDetected", count)
     End Sub
 
     ''' <summary>Adds to the detected-to-date total.</summary>
-    Public Sub week(ByVal count As Integer)
+    Public Sub setDetectedTotal(ByVal count As Integer)
         WriteValue("DetectedTotal", ReadCount("DetectedTotal") + count)
     End Sub
 
     ''' <summary>Sets the last run's removed count.</summary>
-    Public Sub day(ByVal count As Integer)
-        WriteValue("LastRemoved", count)
-    End Sub
-
     Public Sub setRemoved(ByVal count As Integer)
-        day(count)
+        WriteValue("LastRemoved", count)
     End Sub
 
     ''' <summary>Adds to the removed-to-date total.</summary>
@@ -149,43 +137,23 @@ Friend Module Registration
         WriteValue("RemovedTotal", ReadCount("RemovedTotal") + count)
     End Sub
 
-    Public Sub lastscan(ByVal text As String)
+    Public Sub setLastScan(ByVal text As String)
         WriteValue("LastScan", text)
     End Sub
 
-    Public Sub setLastScan(ByVal text As String)
-        lastscan(text)
-    End Sub
-
-    Public Function DateH() As String
+    Public Function GetLastRemovalDate() As String
         Return CStr(ReadValue("LastScan", ""))
     End Function
 
-    Public Function GetLastRemovalDate() As String
-        Return DateH()
-    End Function
-
-    Public Function SpyTotalD() As Integer
+    Public Function GetResultDetected() As Integer
         Return ReadCount("LastDetected")
     End Function
 
-    Public Function GetResultDetected() As Integer
-        Return SpyTotalD()
-    End Function
-
-    Public Function SpyTotalR() As Integer
+    Public Function GetResultDeleted() As Integer
         Return ReadCount("LastRemoved")
     End Function
 
-    Public Function SpyTotalState() As Integer
-        Return SpyTotalR()
-    End Function
-
-    Public Function GetResultDeleted() As Integer
-        Return SpyTotalR()
-    End Function
-
-    Public Function GetItemsRemovedTotal() As Integer
+    Public Function GetItemsDetectedTotal() As Integer
         Return ReadCount("DetectedTotal")
     End Function
 

@@ -15,13 +15,13 @@ Public Class UserControlReport
     Public Sub Init()
         StartupInitializer.Init()
 
-        RemovalDateTimeLabel.Text = CStr(Registration.DateH())
-        RemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalR()))
-        DetectedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalD()))
+        RemovalDateTimeLabel.Text = Registration.GetLastRemovalDate()
+        RemovedLabel.Text = String.Format("{0:###,###}", Registration.GetResultDeleted())
+        DetectedLabel.Text = String.Format("{0:###,###}", Registration.GetResultDetected())
 
         ' This is the count left behind, detected minus removed: 12 detected and 9 removed
         ' gives 3.
-        Dim intUnRemovable As Integer = Registration.SpyTotalD() - Registration.SpyTotalR()
+        Dim intUnRemovable As Integer = Registration.GetResultDetected() - Registration.GetResultDeleted()
 
         '---- If Zero Display it.
         If intUnRemovable = 0 Then
@@ -38,12 +38,12 @@ Public Class UserControlReport
     Private Sub SetTitleText()
 
         '---- Set Title Text.
-        If CInt(Registration.SpyTotalState()) = 0 Then
+        If Registration.GetResultDeleted() = 0 Then
             TitleRemovedLabel.Text = "0 Spy Objects Removed"
-        ElseIf CInt(Registration.SpyTotalState()) = 1 Then
+        ElseIf Registration.GetResultDeleted() = 1 Then
             TitleRemovedLabel.Text = "1 Spy Object Removed"
         Else
-            TitleRemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.SpyTotalR())) & " Spy Objects Removed"
+            TitleRemovedLabel.Text = String.Format("{0:###,###}", Registration.GetResultDeleted()) & " Spy Objects Removed"
         End If
 
         ' This puts the count just right of the title, overlapping it by 8 pixels. A title at

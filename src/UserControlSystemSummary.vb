@@ -23,7 +23,7 @@ Partial Public Class UserControlSystemSummary
             displayCalulatedLabel()
 
             'Figure out ItemsDetected Total
-            If CInt(Registration.GetItemsRemovedTotal()) = 0 Then
+            If Registration.GetItemsDetectedTotal() = 0 Then
 
                 ' The "###,###" format renders zero as an empty string, so zero is written out
                 ' separately here and below.
@@ -32,49 +32,49 @@ Partial Public Class UserControlSystemSummary
             Else
 
                 ItemsDetectedToDateValue.Text = String.Format("{0:###,###}", _
-                                               CInt(Registration.GetItemsRemovedTotal()))
+                                               Registration.GetItemsDetectedTotal())
 
             End If
 
 
             'Figure out ItemsRemoved Total
-            If CInt(Registration.GetItemsDeletedTotal()) = 0 Then
+            If Registration.GetItemsDeletedTotal() = 0 Then
 
                 ItemsRemovedToDateValue.Text = CStr(0)
 
-            ElseIf CInt(Registration.GetItemsDeletedTotal()) = 1 Then
+            ElseIf Registration.GetItemsDeletedTotal() = 1 Then
 
                 ItemsRemovedToDateValue.Text = CStr(1)
 
             Else
 
                 ItemsRemovedToDateValue.Text = String.Format("{0:###,###}", _
-                                                CInt(Registration.GetItemsDeletedTotal()))
+                                                Registration.GetItemsDeletedTotal())
 
             End If
 
             If Registration.GetLastRemovalDate() = "" Then
                 LastScanValue.Text = "Never"
             Else
-                LastScanValue.Text = CStr(Registration.GetLastRemovalDate())
+                LastScanValue.Text = Registration.GetLastRemovalDate()
             End If
 
-            If CInt(Registration.GetResultDetected()) = 0 Then
+            If Registration.GetResultDetected() = 0 Then
                 LastResultDetectedValue.Text = "0 items detected"
 
-            ElseIf CInt(Registration.GetResultDetected()) = 1 Then
+            ElseIf Registration.GetResultDetected() = 1 Then
                 LastResultDetectedValue.Text = "1 item detected"
 
             Else
-                LastResultDetectedValue.Text = String.Format("{0:###,###} items detected", CInt(Registration.GetResultDetected()))
+                LastResultDetectedValue.Text = String.Format("{0:###,###} items detected", Registration.GetResultDetected())
             End If
 
-            If CInt(Registration.GetResultDeleted()) = 0 Then
+            If Registration.GetResultDeleted() = 0 Then
                 LastResultRemovedValue.Text = "0 items removed"
-            ElseIf CInt(Registration.GetResultDeleted()) = 1 Then
+            ElseIf Registration.GetResultDeleted() = 1 Then
                 LastResultRemovedValue.Text = "1 item removed"
             Else
-                LastResultRemovedValue.Text = String.Format("{0:###,###} items removed", CInt(Registration.GetResultDeleted()))
+                LastResultRemovedValue.Text = String.Format("{0:###,###} items removed", Registration.GetResultDeleted())
             End If
 
             AppVersionValue.Text = CStr(AppSettings.ApplicationVersion)
@@ -100,12 +100,12 @@ Partial Public Class UserControlSystemSummary
     End Sub
 
     Private Sub displayCalulatedLabel() 'Figures out total removed and displays it in a label
-        If CInt(Registration.GetItemsDeletedTotal()) = 0 Then
+        If Registration.GetItemsDeletedTotal() = 0 Then
             TitleRemovedLabel.Text = "0 Spy Objects Removed To Date"
-        ElseIf CInt(Registration.GetItemsDeletedTotal()) = 1 Then
+        ElseIf Registration.GetItemsDeletedTotal() = 1 Then
             TitleRemovedLabel.Text = "1 Spy Object Removed To Date"
         Else
-            TitleRemovedLabel.Text = String.Format("{0:###,###}", CInt(Registration.GetItemsDeletedTotal())) _
+            TitleRemovedLabel.Text = String.Format("{0:###,###}", Registration.GetItemsDeletedTotal()) _
                                              & " Spy Objects Removed To Date"
         End If
 

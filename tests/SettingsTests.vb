@@ -24,7 +24,7 @@ Imports NUnit.Framework
         Dim panel As UserControlGeneralSettings = ProgramStartup.MainForm.ucGeneralSettings
         panel.Init()
         TestData.Click(panel.ScanOnLoadCheckBox)
-        Assert.IsTrue(Registration.AppScan())
+        Assert.IsTrue(Registration.getLoadScan())
 
         TestData.StopProgram()
         TestData.StartProgram()
