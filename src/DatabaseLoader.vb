@@ -19,7 +19,6 @@ Friend Class DatabaseLoader
         Dim xmlDBReader As XmlTextReader
         Dim so As SpyObject
         Dim procObject As SpyObject
-        Dim xmlDBSchema As XMLSchema
 
         Try
             ' Running processes are queued before any database entry. Each one is a SpyObject
@@ -54,9 +53,6 @@ Friend Class DatabaseLoader
             ' No resolver, so no external DTD or entity is fetched while reading.
             xmlDBReader.XmlResolver = Nothing
 
-            'create the xml schema
-            xmlDBSchema = New XMLSchema
-            Dim db_line As String
             While (xmlDBReader.Read())
                 'check to see if we should end the load
                 If (ScanQueues.StopRequested = True) Then
@@ -69,8 +65,7 @@ Friend Class DatabaseLoader
                 ' Fields are matched by element name alone. A repeated field overwrites the
                 ' earlier value, and empty or whitespace-only text becomes "n/a".
                 If (xmlDBReader.NodeType = XmlNodeType.Element) Then
-                    db_line = xmlDBReader.Name
-                    Select Case db_line
+                    Select Case xmlDBReader.Name
                         ' A field element must sit inside a SpyObject. Before the first one, so is
                         ' Nothing and the load ends in the Catch.
                         Case XMLSchema.SpyObject
@@ -191,7 +186,7 @@ Friend Class DatabaseLoader
 
             Dim version_id As Object
             While (xtr_db.Read())
-                If (xtr_db.NodeType = XmlNodeType.Element) AndAlso (xtr_db.Name = "version") Then
+                If (xtr_db.NodeType = XmlNodeType.Element) AndAlso (xtr_db.Name = XMLSchema.Version) Then
                     version_id = xtr_db.GetAttribute("id")
                     xtr_db.Close()
                     sr_db.Close()
@@ -234,7 +229,7 @@ Friend Class DatabaseLoader
 
             Dim version_date As Object
             While (xtr_db.Read())
-                If (xtr_db.NodeType = XmlNodeType.Element) AndAlso (xtr_db.Name = "version") Then
+                If (xtr_db.NodeType = XmlNodeType.Element) AndAlso (xtr_db.Name = XMLSchema.Version) Then
                     version_date = xtr_db.GetAttribute("date")
                     xtr_db.Close()
                     sr_db.Close()

@@ -23,7 +23,7 @@ Class ObjectValidator
         If so.id Is Nothing Then Exit Sub
         If Not isPresent(so) Then Exit Sub
         If ProgramStartup.MainForm.ignoreList.Exists(so) Then Exit Sub
-        SyncLock ProgramStartup.[SyncLock]
+        SyncLock ProgramStartup.DetectionsLock
             mRecorder.RecordObject(so)
         End SyncLock
     End Sub

@@ -8,7 +8,7 @@ Friend Module ProgramStartup
 
     Public MainForm As FormMain
     Public LiveUpdateForm As FormLiveUpdate
-    Public [SyncLock] As Object
+    Public DetectionsLock As Object
     Public UiInvoker As MethodInvoker
 
     Public Detections As Detected
@@ -17,7 +17,7 @@ Friend Module ProgramStartup
     <STAThread()> Public Sub Main()
 
         AppTraceSwitch = New TraceSwitch(AppSettings.ProductName, "Trace level of " & AppSettings.ProductName)
-        [SyncLock] = New Object
+        DetectionsLock = New Object
         Trace.Listeners.Add(New LogTraceListener)
 
         ' At Warning level TraceInfo is False, so the Info lines below are not written.

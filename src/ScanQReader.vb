@@ -6,11 +6,11 @@ Imports System.Collections
 ''' </summary>
 Public Class ScanQReader
 
-    Private scanreader As ObjectValidator
+    Private validator As ObjectValidator
     Public Items As Queue
 
     Sub New()
-        scanreader = New ObjectValidator()
+        validator = New ObjectValidator()
     End Sub
 
     Sub readQ(ByVal state As Object)
@@ -31,7 +31,7 @@ Public Class ScanQReader
                     ' displayed and validated.
                     so = Items.Peek()
                     ProgramStartup.MainForm.ucScan.updateScanView(so.value, so.type, 1)
-                    scanreader.insertDisplay(so)
+                    validator.insertDisplay(so)
                     Items.Dequeue()
                 ElseIf Items.Peek = -1 Then
                     Exit While

@@ -41,7 +41,7 @@ Module ScanQueues
     ''' <summary>
     ''' Starts the registry, file and hosts readers, each on its own thread and its own queue.
     ''' </summary>
-    Public Sub CheckInternet()
+    Public Sub StartReaders()
         qRegistryReader = New ScanQReader()
         qFileReader = New ScanQReader()
         qHostReader = New ScanQReader()

@@ -13,7 +13,7 @@ Public Class UserControlGeneralSettings
     ''' unchecked here, so this expects a fresh control.
     ''' </summary>
     Public Sub Init()
-        StartupInitializer.Init()
+        PanelInitializer.Init()
 
         If Registration.StartupEnabled() = True Then
             Me.StartupCheckBox.CheckState = CheckState.Checked

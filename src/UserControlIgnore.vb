@@ -10,7 +10,7 @@ Public Class UserControlIgnore
     ''' ig is Nothing until Init runs, so call Init before the list or the Remove label is used.
     ''' </summary>
     Public Sub Init()
-        StartupInitializer.Init()
+        PanelInitializer.Init()
         ig = New Ignore()
         LoadList()
     End Sub

@@ -13,7 +13,7 @@ Public Class UserControlReport
     End Sub
 
     Public Sub Init()
-        StartupInitializer.Init()
+        PanelInitializer.Init()
 
         RemovalDateTimeLabel.Text = Registration.GetLastRemovalDate()
         RemovedLabel.Text = String.Format("{0:###,###}", Registration.GetResultDeleted())

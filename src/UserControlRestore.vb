@@ -6,7 +6,7 @@ Partial Public Class UserControlRestore
     End Sub
 
     Public Sub Init()
-        StartupInitializer.Init()
+        PanelInitializer.Init()
         ' Clearing first keeps repeated Init calls from listing points twice.
         RestorePointsList.Items.Clear()
         SystemTools.PopulateRestorePoints(RestorePointsList)

@@ -20,7 +20,7 @@ Public Class UserControlResults
     ''' </summary>
     Public Sub Init(ByRef ucDetected As System.Windows.Forms.UserControl)
 
-        StartupInitializer.Init()
+        PanelInitializer.Init()
         ' Each Init gives the main form a new Ignore list, so entries added during an earlier Init
         ' are not carried over in this object.
         ProgramStartup.MainForm.ignoreList = New Ignore

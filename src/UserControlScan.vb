@@ -13,12 +13,12 @@ Public Class UserControlScan
 
     End Sub
 
-    Private Sub Hook(ByVal b As ProgressBar, ByVal d As Integer)
+    Private Sub SetBackColor(ByVal b As ProgressBar, ByVal d As Integer)
         ' Win32 PBM_SETBKCOLOR; d is a COLORREF background colour.
         SendMessage(b.Handle, &H2001, 0, d)
     End Sub
 
-    Private Sub UnHook(ByVal b As ProgressBar, ByVal d As Integer)
+    Private Sub SetBarColor(ByVal b As ProgressBar, ByVal d As Integer)
         ' Win32 PBM_SETBARCOLOR; d is a COLORREF bar colour.
         SendMessage(b.Handle, &H409, 0, d)
     End Sub
@@ -26,7 +26,7 @@ Public Class UserControlScan
     Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
     Public Sub Init(ByRef ucDetected As UserControl)
-        StartupInitializer.Init()
+        PanelInitializer.Init()
         MainForm.ignoreList = New Ignore
 
         Me.DetectedSpywareList.Items.Clear()
@@ -45,10 +45,10 @@ Public Class UserControlScan
         ScanQueues.ClearAll()
         ' Reset before loading starts so a stop from the last scan does not end this one.
         ScanQueues.StopRequested = False
-        Dim rt As New DatabaseLoader
+        Dim loader As New DatabaseLoader
         ' Runs on a pool thread; Init returns before the database is loaded.
-        ThreadPool.QueueUserWorkItem(AddressOf rt.LoadDatabase)
-        ScanQueues.CheckInternet()
+        ThreadPool.QueueUserWorkItem(AddressOf loader.LoadDatabase)
+        ScanQueues.StartReaders()
 
     End Sub
 

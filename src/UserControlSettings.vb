@@ -14,7 +14,7 @@ Public Class UserControlSettings
     End Sub
 
     Public Sub Init()
-        StartupInitializer.Init()
+        PanelInitializer.Init()
     End Sub
 
   Private Sub GeneralSettingsLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles GeneralSettingsLink.LinkClicked

@@ -14,7 +14,7 @@ Partial Public Class UserControlSystemSummary
     Public Sub Init()
 
         ' This call is outside the Try, so its exceptions reach the caller.
-        StartupInitializer.Init()
+        PanelInitializer.Init()
 
         ' Any exception skips the remaining labels without notice, so later fields keep whatever
         ' they showed before.

@@ -20,7 +20,7 @@ Public Class UserControlUpdates
 
     Public Sub Init()
 
-        StartupInitializer.Init()
+        PanelInitializer.Init()
         LiveUpdateForm.setupLiveUpdate(False)
         ' The dialog blocks, so the summary is refreshed only after live update closes.
         LiveUpdateForm.ShowDialog()
@@ -32,7 +32,7 @@ Public Class UserControlUpdates
 
     Public Sub InitOnAppStart()
 
-        ' This passes True where Init passes False, and it skips StartupInitializer.
+        ' This passes True where Init passes False, and it skips PanelInitializer.
         LiveUpdateForm.setupLiveUpdate(True)
         LiveUpdateForm.ShowDialog()
 

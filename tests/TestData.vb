@@ -61,7 +61,7 @@ Friend Module TestData
     ''' </summary>
     Public Sub StartProgram()
         ProgramStartup.AppTraceSwitch = New TraceSwitch("SpySifter", "tests")
-        ProgramStartup.[SyncLock] = New Object
+        ProgramStartup.DetectionsLock = New Object
         ProgramStartup.Detections = New Detected
         ProgramStartup.MainForm = New FormMain
         ProgramStartup.LiveUpdateForm = New FormLiveUpdate

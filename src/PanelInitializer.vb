@@ -1,7 +1,7 @@
-Friend Module StartupInitializer
+Friend Module PanelInitializer
 
     ''' <summary>
-    ''' Sets the scan queues' stop flag; general settings Init calls this first.
+    ''' Sets the scan queues' stop flag; each panel's Init calls this first.
     ''' </summary>
     Public Sub Init()
         ScanQueues.StopRequested = True
