@@ -3,49 +3,49 @@ Imports System.Math
 
 Public Class Detected
 #Region "private variables"
-    Private mp As Hashtable
+    Private spyObjects As Hashtable
     'a flag so we only increment the
     'statistics once. 
-    Private mf As Boolean = True
+    Private statsPending As Boolean = True
 #End Region
 
     Public Sub New()
-        mp = New Hashtable()
+        spyObjects = New Hashtable()
 
     End Sub
 
     Public Sub Add(ByRef so As SpyObject)
         Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Found: " & so.item & " @ " & so.value)
 
-        mp.Add(CInt(so.id), so)
+        spyObjects.Add(CInt(so.id), so)
     End Sub
 
     Public Function Count() As Integer
-        Return mp.Count
+        Return spyObjects.Count
     End Function
 
     Public Sub Clear()
-        mp.Clear()
+        spyObjects.Clear()
     End Sub
 
     Public Sub recordStats()
-        If mf Then
+        If statsPending Then
             Registration.setDetected(Count)
             Registration.setDetectedTotal(Count)
             Registration.setRemoved(0)
             Registration.setLastScan(Now.ToString("MMMM dd, yyyy") & " " & _
                           Now.ToString("a\t hh:mm tt"))
 
-            mf = False
+            statsPending = False
         End If
     End Sub
 
     Public Function GetKeys() As ICollection
-        Return mp.Keys
+        Return spyObjects.Keys
     End Function
 
     Public Function GetItem(ByVal Key As Integer) As SpyObject
-        Return mp.Item(Key)
+        Return spyObjects.Item(Key)
     End Function
 
     Public Function Exists(ByRef soFind As SpyObject) As Boolean
@@ -54,7 +54,7 @@ Public Class Detected
         'value and type properties. if both are the same
         'then found so return true.
         Dim so As SpyObject
-        For Each so In mp.Values
+        For Each so In spyObjects.Values
             If soFind.value = so.value And soFind.Type = so.Type Then
                 Return True
             End If
@@ -66,7 +66,7 @@ Public Class Detected
     End Function
 
     Public Sub Remove(ByRef so As SpyObject)
-        If Exists(so) Then mp.Remove(CInt(so.id))
+        If Exists(so) Then spyObjects.Remove(CInt(so.id))
     End Sub
 
 End Class

@@ -204,14 +204,14 @@ Public Class FormLiveUpdate
             Me.Show()
             Application.DoEvents()
 
-            Dim requestStream As Stream = File.Create(AppSettings.InstallDir & "\" & AppSettings.LiveUpdateFolder & "\" & pkg)
+            Dim packageFile As Stream = File.Create(AppSettings.InstallDir & "\" & AppSettings.LiveUpdateFolder & "\" & pkg)
             Try
                 Do
 
                     bytesRead = responseStream.Read(buffer, 0, 1024)
 
                     If bytesRead <= 0 Then Exit Do
-                    requestStream.Write(buffer, 0, bytesRead)
+                    packageFile.Write(buffer, 0, bytesRead)
                     bytesReceived = bytesReceived + bytesRead
                     If bytesReceived < DownloadProgress.Maximum Then DownloadProgress.Value = bytesReceived
                     ProgressLabel.Text = "Bytes Downloaded: " & String.Format("{0:###,###}", bytesReceived)
@@ -223,7 +223,7 @@ Public Class FormLiveUpdate
                 Application.DoEvents()
             Finally
                 responseStream.Close()
-                requestStream.Close()
+                packageFile.Close()
             End Try
         End Sub
 
@@ -243,8 +243,7 @@ Public Class FormLiveUpdate
 
             ' Create the Append Cache
             Dim writer As New BinaryWriter(File.OpenWrite(AppSettings.InstallDir & "\" & AppSettings.DefinitionsTempFile))
-            Dim buffer(31) As Byte
-            buffer = SystemTools.RandomBytes(31)
+            Dim buffer As Byte() = SystemTools.RandomBytes(31)
             writer.Write(buffer, 0, 31)
             writer.Close()
 

@@ -83,7 +83,6 @@ Public Class FormMain
         lblSummary_Click(sender, e)
         Me.Show()
 		'=================================================================
-		Dim OSVer As New OSVersion()
 		OSVersion.CheckOS()
 
 		If Registration.getLoadUpdate() = True Then

@@ -5,42 +5,42 @@ Imports SpySifter.AppSettings
 Imports ICSharpCode.SharpZipLib.GZip
 
 Public Class Ignore
-    Private mp As Hashtable
+    Private spyObjects As Hashtable
 
     Public Sub New()
-        mp = New Hashtable()
+        spyObjects = New Hashtable()
         'if we have signatures written out previously load them up.
         populateIgnore()
     End Sub
 
     Public Sub Add(ByVal so As SpyObject)
-        mp.Add(CInt(so.id), so)
+        spyObjects.Add(CInt(so.id), so)
         saveIgnore()
     End Sub
 
     Public Function Exists(ByVal so As SpyObject) As Boolean
-        If mp.Item(CInt(so.id)) Is Nothing Then Return False
+        If spyObjects.Item(CInt(so.id)) Is Nothing Then Return False
         Return True
     End Function
 
     Public Sub Remove(ByVal so As SpyObject)
         If Me.Exists(so) Then
-            mp.Remove(CInt(so.id))
+            spyObjects.Remove(CInt(so.id))
             saveIgnore()
         End If
     End Sub
 
     Public Function GetKeys() As ICollection
-        Return mp.Keys
+        Return spyObjects.Keys
     End Function
 
 
     Public Function GetItem(ByVal Key As Integer) As SpyObject
-        Return mp.Item(Key)
+        Return spyObjects.Item(Key)
     End Function
 
     Public Function Count() As Integer
-        Return mp.Count
+        Return spyObjects.Count
     End Function
 
     Private Sub saveIgnore()
@@ -76,7 +76,7 @@ Public Class Ignore
         Dim schema As New XMLSchema
 
         xmlwriter.WriteStartElement(schema.IgnoreObject)
-        For Each so In mp.Values
+        For Each so In spyObjects.Values
             xmlwriter.WriteStartElement(schema.SpyObject)
             xmlwriter.WriteStartElement(schema.Id)
             xmlwriter.WriteCData(so.id)
@@ -139,8 +139,7 @@ Public Class Ignore
 
             While (xmlreader.Read())
                 If xmlreader.NodeType = XmlNodeType.Element Then
-                    Dim tmp = xmlreader.Name
-                    Select Case tmp
+                    Select Case xmlreader.Name
                         Case schema.SpyObject
                             so = New SpyObject()
                         Case schema.Id
@@ -210,7 +209,7 @@ Public Class Ignore
                     End Select
                 ElseIf xmlreader.NodeType = XmlNodeType.EndElement Then
                     If xmlreader.Name = schema.SpyObject Then
-                        mp.Add(CInt(so.id), so)
+                        spyObjects.Add(CInt(so.id), so)
                     End If
                 End If
             End While

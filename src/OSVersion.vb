@@ -38,7 +38,7 @@ Public Class OSVersion
 
                                 If OSVersionCsdBuild = 2222 Then
 
-                                    osNameString = "Windows 98 Second Edition"
+                                    osNameString = Windows982nd
                                 Else
 
                                     osNameString = Windows98

@@ -89,8 +89,6 @@ Public Class Remover
             Trace.Unindent()
 
             '-- Registers for deletion on NT, W2k, XP --'
-            Dim os As OSVersion
-            os = New OSVersion
             ' Reboot deletion is registered only on XP and 2000. A Nothing target with
             ' MOVEFILE_DELAY_UNTIL_REBOOT means delete at restart. It is counted even though the
             ' file stays until then.

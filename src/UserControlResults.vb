@@ -76,7 +76,6 @@ Public Class UserControlResults
         End If
 
         'Determine Operating System
-        Dim osVer As New OSVersion
         If OSVersion.GetPlatformName() = OSVersion.WindowsXP Then
             RestorePointCheckBox.CheckState = CheckState.Checked
             RestorePointCheckBox.Enabled = True
@@ -342,8 +341,8 @@ Public Class UserControlResults
 
         If DetectedSpywareList.SelectedItems.Count <> 0 Then
             'Create an instance of the balloon tooltip class
-            fs = New BalloonToolTip()
-            With fs
+            balloon = New BalloonToolTip()
+            With balloon
                 .Style = BalloonToolTip.ttStyleEnum.TTBalloon
                 .Icon = BalloonToolTip.ttIconType.TTIconInfo
                 .Title = balloonTitle
@@ -371,8 +370,8 @@ Public Class UserControlResults
     ''' Called on mouse leave so the balloon closes when the pointer leaves the link.
     ''' </summary>
     Private Sub destroyTooltip()
-        If Not fs Is Nothing Then
-            fs.Destroy()
+        If Not balloon Is Nothing Then
+            balloon.Destroy()
         End If
     End Sub
 
@@ -417,7 +416,7 @@ Public Class UserControlResults
         End If
     End Function
 
-    Private fs As BalloonToolTip
+    Private balloon As BalloonToolTip
 
 #Region " Tool Tip Events "
 

@@ -20,7 +20,7 @@ Partial Public Class UserControlSystemSummary
         ' they showed before.
         Try
 
-            displayCalulatedLabel()
+            displayCalculatedLabel()
 
             'Figure out ItemsDetected Total
             If Registration.GetItemsDetectedTotal() = 0 Then
@@ -99,7 +99,7 @@ Partial Public Class UserControlSystemSummary
         System.Diagnostics.Process.Start(AppSettings.VendorUrl)
     End Sub
 
-    Private Sub displayCalulatedLabel() 'Figures out total removed and displays it in a label
+    Private Sub displayCalculatedLabel() 'Figures out total removed and displays it in a label
         If Registration.GetItemsDeletedTotal() = 0 Then
             TitleRemovedLabel.Text = "0 Spy Objects Removed To Date"
         ElseIf Registration.GetItemsDeletedTotal() = 1 Then
