@@ -123,7 +123,6 @@ Public Class Remover
         Dim hostsfile As String
         Dim linein As String
         Dim lineout As String
-        Dim hf_name As String
         Try
             ' Counted before the attempt. If neither hosts file exists, the method returns without
             ' touching bStatus.
@@ -183,29 +182,29 @@ Public Class Remover
     End Sub
 
     Private Sub RemoveRegKey(ByRef so As SpyObject)
-        Dim s1 As String
-        Dim s2 As String
+        Dim hiveName As String
+        Dim subKey As String
 
         iRCount = iRCount + 1
-        ' The value must be HIVE\subkey. For example, "HKEY_CURRENT_USER\Software\X" gives s1
-        ' "HKEY_CURRENT_USER" and s2 "Software\X". Without a backslash, Substring throws here,
-        ' outside the Try.
-        s1 = UCase(so.value.Substring(0, so.value.IndexOf("\")))
-        s2 = so.value.Substring(so.value.IndexOf("\") + 1, so.value.Length - so.value.IndexOf("\") - 1)
+        ' The value must be HIVE\subkey. For example, "HKEY_CURRENT_USER\Software\X" gives
+        ' hiveName "HKEY_CURRENT_USER" and subKey "Software\X". Without a backslash, Substring
+        ' throws here, outside the Try.
+        hiveName = UCase(so.value.Substring(0, so.value.IndexOf("\")))
+        subKey = so.value.Substring(so.value.IndexOf("\") + 1, so.value.Length - so.value.IndexOf("\") - 1)
         Try
             ' Only full hive names match. Any other prefix deletes nothing but is still logged as
             ' removed.
-            Select Case s1
+            Select Case hiveName
                 Case "HKEY_CLASSES_ROOT"
-                    Registry.ClassesRoot.DeleteSubKeyTree(s2)
+                    Registry.ClassesRoot.DeleteSubKeyTree(subKey)
                 Case "HKEY_CURRENT_USER"
-                    Registry.CurrentUser.DeleteSubKeyTree(s2)
+                    Registry.CurrentUser.DeleteSubKeyTree(subKey)
                 Case "HKEY_CURRENT_CONFIG"
-                    Registry.CurrentConfig.DeleteSubKeyTree(s2)
+                    Registry.CurrentConfig.DeleteSubKeyTree(subKey)
                 Case "HKEY_LOCAL_MACHINE"
-                    Registry.LocalMachine.DeleteSubKeyTree(s2)
+                    Registry.LocalMachine.DeleteSubKeyTree(subKey)
                 Case "HKEY_USERS"
-                    Registry.Users.DeleteSubKeyTree(s2)
+                    Registry.Users.DeleteSubKeyTree(subKey)
             End Select
             Trace.WriteLineIf(ProgramStartup.AppTraceSwitch.TraceInfo, "Removed RegKey Object: " & so.item & " @ " & so.value)
         Catch e As Exception

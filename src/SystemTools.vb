@@ -139,11 +139,9 @@ Module SystemTools
 
     Public Sub ExtractZip(ByVal FileToUnzip As String, ByVal PathToUnzipTo As String)
 
-        Dim tempFileName As String = FileToUnzip
-
         Dim extractFolder As String = Path.GetDirectoryName(Path.GetFullPath(PathToUnzipTo & "_"))
 
-        Dim Unzipper As New ZipInputStream(File.OpenRead(tempFileName))
+        Dim Unzipper As New ZipInputStream(File.OpenRead(FileToUnzip))
 
         Dim ZipEntry As ZipEntry = Unzipper.GetNextEntry()
 
@@ -155,7 +153,7 @@ Module SystemTools
 
             Dim entryName As String = ZipEntry.Name.ToString()
 
-            Dim fn As Integer
+            Dim bytesRead As Integer
 
             Dim outputPath As String = Path.GetFullPath(PathToUnzipTo & entryName)
 
@@ -173,15 +171,15 @@ Module SystemTools
 
                     Do While Amount > 0
 
-                        fn = Unzipper.Read(buffer, 0, 1024)
+                        bytesRead = Unzipper.Read(buffer, 0, 1024)
 
-                        If fn <= 0 Then Exit Do
+                        If bytesRead <= 0 Then Exit Do
 
-                        entryWriter.Write(buffer, 0, fn)
+                        entryWriter.Write(buffer, 0, bytesRead)
 
                         buffer = New Byte(1024) {}
 
-                        Amount = Amount - fn
+                        Amount = Amount - bytesRead
 
                     Loop
 
